@@ -1,0 +1,4 @@
+Partial Public Class CommonFormELECT
+    Inherits System.Windows.Forms.Form
+
+End Class

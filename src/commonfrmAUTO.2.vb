@@ -1,0 +1,9 @@
+Imports System.Math
+Partial Public Class CommonfrmAUTO
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+#End Region
+
+End Class
