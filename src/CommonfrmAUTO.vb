@@ -31,7 +31,6 @@ Partial Public Class CommonfrmAUTO
     ''' </summary>
     Private FromIndex As String
     Private d1 As String
-    Private d As String
     Private f1 As String
     Private f3 As String
     Private v As String

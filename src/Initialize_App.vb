@@ -86,7 +86,7 @@ Module Module2
     Public K As Integer
     Public LL As Integer
     Public MM As Integer
-    Public arrUnitID(16) As Long
+    Public arrUnitID(16) As String
     Public arrUnitIDmetnus(16) As String
     Public arrUnitIDorig(16) As String
     Public arrUnitNamemetnus(16) As String
@@ -94,6 +94,7 @@ Module Module2
     Public f3_metnus(16) As String
     Public f3_orig(16) As String
     Public strserial, strreturnVal As String
+    Public id_metric, id_us, staticname As String
 
     Public bytSelectItem As Byte
     Public II, x, Intformnumber, lngColNo As Long
@@ -342,7 +343,7 @@ Public Class Initialize_App
                 Dim a(7) As String
                 a(0) = "12000"
                 a(1) = CStr(10 + Month(Date.Today))
-                a(2) = CStr(10 + Day(Date.Today))
+                a(2) = CStr(10 + DateAndTime.Day(Date.Today))
                 a(3) = CStr(10 + Month(Date.Today))
                 a(4) = CStr(10 + Second(Date.Now))
                 a(5) = CStr(10 + Hour(Date.Now))

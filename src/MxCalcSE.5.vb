@@ -7,45 +7,6 @@ Imports System.Math
 Partial Public Class MxCalcSE
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Holds the text before the first "(" of the last picked lstInfo item.
-    ''' </summary>
-    Dim str_funcName As String
-    ''' <summary>
-    ''' False until the first cmdShift_Click, then flipped on each click.
-    ''' </summary>
-    Dim _Shift As Boolean
-    Dim Unitbtn() As PictureButton
-    Dim Tipbtn() As PictureButton
-    ''' <summary>
-    ''' Copy of txtVal.Text after the message cleanup in txtVal_TextChanged.
-    ''' </summary>
-    Dim varvalue As String
-#Region "Controls"
-
-    Friend WithEvents Panel_Menu As System.Windows.Forms.Panel
-    Friend WithEvents Panel_Unit As System.Windows.Forms.Panel
-    Friend WithEvents lst_Prop As System.Windows.Forms.ListBox
-    Friend WithEvents lst_From_To As System.Windows.Forms.ListBox
-    Friend WithEvents txtVal As System.Windows.Forms.TextBox
-    Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents cbConstant As System.Windows.Forms.ListBox
-    Friend WithEvents lstInfo As System.Windows.Forms.ListBox
-    Friend WithEvents txtinput As System.Windows.Forms.TextBox
-    Friend WithEvents PnlStatistics As System.Windows.Forms.Panel
-    Friend WithEvents PanelInput As System.Windows.Forms.Panel
-    Friend WithEvents Pnl_Tip As System.Windows.Forms.Panel
-    Friend WithEvents txt_Person As System.Windows.Forms.TextBox
-    Friend WithEvents txt_Percent As System.Windows.Forms.TextBox
-    Friend WithEvents txt_From As System.Windows.Forms.TextBox
-    Friend WithEvents txt_To As System.Windows.Forms.TextBox
-    Friend WithEvents lbl_Property As System.Windows.Forms.Label
-    Friend WithEvents lbl_From As System.Windows.Forms.Label
-    Friend WithEvents lbl_To As System.Windows.Forms.Label
-    Friend WithEvents lbl_Percent As System.Windows.Forms.Label
-    Friend WithEvents lbl_Person As System.Windows.Forms.Label
-#End Region
 
     Private Sub lstInfo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstInfo.SelectedIndexChanged
         '------------------------------------------------------ 

@@ -242,7 +242,7 @@ Partial Public Class MxCalcSE
 
                 txtinput.Text = ""
                 txtinput.Text = txtVal.Text
-                passwd_unit = "<UNIT_PASSWORD>"
+                passwd_unit = "dbwinck"
                 strCost = lst_Prop.SelectedValue.ToString
                 rec1 = New Recordset
                 ' Doubling each quote keeps an apostrophe inside the quoted value as literal text.
@@ -356,7 +356,7 @@ Partial Public Class MxCalcSE
         End If
     End Sub
     Function Get_Factor(ByVal str As String) As Double
-        passwd_unit = "<UNIT_PASSWORD>"
+        passwd_unit = "dbwinck"
         Dim strCost As String
         strCost = lst_Prop.SelectedValue.ToString
         rec1 = New Recordset

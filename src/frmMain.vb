@@ -205,7 +205,7 @@ Public Class frmMain
         Try
             lblDisplay.Text = ""
             Label2.Text = ""
-            Connect()
+            Initialize_App.Connect()
 
             ' Reads the group ID and name that frmMain_Closing saves under the same key and value
             ' names.
@@ -247,7 +247,7 @@ Public Class frmMain
             If (App_State = 0) Then
                 ' For example, a Get_Set_Count of 3 gives 15 - (3 - 1) = 13 uses left. Shown only
                 ' while App_State is 0.
-                MsgBox("Evaluation version will expire after " & CStr(15 - CInt(CDbl(Get_Set_Count) - 1)) & " uses ")
+                MsgBox("Evaluation version will expire after " & CStr(15 - CInt(CDbl(Initialize_App.Get_Set_Count) - 1)) & " uses ")
             End If
         Catch
         End Try

@@ -59,7 +59,7 @@ Public Class frmNew
     Dim dblUnitVal As Double
     Dim passwd_unit As String
     Private Sub cbProperty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbProperty.SelectedIndexChanged
-        passwd_unit = "UNIT_KEY_PLACEHOLDER"
+        passwd_unit = "dbwinck"
         Dim cbProp1 As String
         cbProp1 = cbProperty.SelectedValue.ToString
         ' Remembered for the duplicate check and base unit lookup when Add is pressed. Unit mode
@@ -203,7 +203,7 @@ Public Class frmNew
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        passwd_unit = "UNIT_KEY_PLACEHOLDER"
+        passwd_unit = "dbwinck"
         If rButProperty.Checked = True Then
             ' In Property mode this box holds the base unit's name, so a number is rejected. In
             ' Unit mode the same box holds the factor and must be numeric.
@@ -235,7 +235,7 @@ Public Class frmNew
             ' Each part has 10 added, so every part is two digits and the ID is always 8 digits.
             ' For example, day 5 at 14:07:30 gives "15" "17" "24" "40", which is "15172440". No
             ' month or year is included, so the same day of month and second give the same ID.
-            strID = CStr(Day(Today) + 10) & CStr(Minute(Now) + 10) & CStr(Hour(Now) + 10) & CStr(Second(Now) + 10)
+            strID = CStr(DateAndTime.Day(Today) + 10) & CStr(Minute(Now) + 10) & CStr(Hour(Now) + 10) & CStr(Second(Now) + 10)
             rec1 = New Recordset()
             ' A new property is written with the same ID to both tbProperty and tbUserProperty.
             ' Its base unit is then written to both tbUnits and tbUserUnits.
@@ -326,7 +326,7 @@ Public Class frmNew
             rec1 = New Recordset()
             rec1.Open("Select * from tbUnits", con, LockType.adLockOptimistic, System.Data.CommandType.Text)
             rec1.AddNew()
-            strID = CStr(Day(Today) + 10) & CStr(Minute(Now) + 10) & CStr(Hour(Now) + 10) & CStr(Second(Now) + 10)
+            strID = CStr(DateAndTime.Day(Today) + 10) & CStr(Minute(Now) + 10) & CStr(Hour(Now) + 10) & CStr(Second(Now) + 10)
             rec1.Fields(0).Value = strID
             rec1.Fields(1).Value = encUnit
             rec1.Fields(4).Value = "0"

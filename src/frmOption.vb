@@ -280,7 +280,7 @@ Public Class frmoption
 
 
         ElseIf rbutUnit.Checked Then
-            passwd_unit = "YOUR_UNIT_KEY"
+            passwd_unit = "dbwinck"
             rec1 = New Recordset
 
             If rec1.State = ObjectStateEnum.adStateClosed Then
@@ -403,7 +403,7 @@ Public Class frmoption
             If (bytflgIndex = 0) Then   'for Unit
 
                 Dim unitText As String = lst1.Text
-                str_passwd = "YOUR_UNIT_KEY"
+                str_passwd = "dbwinck"
                 rec4 = New Recordset
                 ' The row is found by UName equal to EncryptText of the shown text, so a match
                 ' needs that call to return exactly the stored string; with no match, reading
@@ -617,7 +617,7 @@ Public Class frmoption
         Try
             If (bytflgIndex = 0) Then  ' Unit
                 Dim unitText As String = lst2.Text
-                str_passwd = "YOUR_UNIT_KEY"
+                str_passwd = "dbwinck"
                 If rec4.State = ObjectStateEnum.adStateClosed Then
                 Else
                     rec4.Close()

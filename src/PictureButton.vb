@@ -1,0 +1,54 @@
+''' <summary>
+''' The image button of every screen: paints BackgroundImage, PressedImage while pressed, and its
+''' Text in ForeColor.
+''' </summary>
+Public Class PictureButton
+    Inherits Control
+
+    Private _pressedImage As Image
+    Private pressed As Boolean
+
+    Public Property PressedImage() As Image
+        Get
+            Return _pressedImage
+        End Get
+        Set(ByVal value As Image)
+            _pressedImage = value
+            Invalidate()
+        End Set
+    End Property
+
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        pressed = True
+        Invalidate()
+        MyBase.OnMouseDown(e)
+    End Sub
+
+    Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
+        pressed = False
+        Invalidate()
+        MyBase.OnMouseUp(e)
+    End Sub
+
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        Invalidate()
+        MyBase.OnTextChanged(e)
+    End Sub
+
+    Protected Overrides Sub OnPaintBackground(ByVal e As PaintEventArgs)
+    End Sub
+
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        Dim img As Image = BackgroundImage
+        If pressed And Not _pressedImage Is Nothing Then img = _pressedImage
+        e.Graphics.Clear(BackColor)
+        If Not img Is Nothing Then e.Graphics.DrawImage(img, ClientRectangle)
+        Dim fmt As New StringFormat
+        fmt.Alignment = StringAlignment.Center
+        fmt.LineAlignment = StringAlignment.Center
+        Using b As New SolidBrush(ForeColor)
+            e.Graphics.DrawString(Text, Font, b, New RectangleF(0, 0, Width, Height), fmt)
+        End Using
+        MyBase.OnPaint(e)
+    End Sub
+End Class

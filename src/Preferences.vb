@@ -1,0 +1,3 @@
+Public Class Preferences
+    Inherits Form
+End Class

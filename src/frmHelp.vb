@@ -1,0 +1,4 @@
+Public Class frmHelp
+    Inherits Form
+    Friend WithEvents LblTitle As New Label
+End Class
