@@ -224,7 +224,7 @@ Module Module2
     Function AppPath() As String
         ' This is the folder of the running assembly. Connect opens the "WinCK" database from
         ' here.
-        AppPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase.ToString)
+        AppPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
     End Function
 
     ''' <summary>

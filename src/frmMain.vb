@@ -41,6 +41,7 @@ Public Class frmMain
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
         ' Created after InitializeComponent because it needs IList1 and IListlogo2 to hold their
         ' images. These bounds match the portrait layout.
@@ -516,6 +517,9 @@ Public Class frmMain
         Try
             flap11 = 1
             mainvalue()
+            staticname = value
+            gp_nm = Label2.Text
+            CalculatorNm = Trim(lblDisplay.Text)
             ' An empty value means mainvalue resolved nothing, so no screen opens.
             If Len(value) = 0 Then
                 MsgBox("No Items Selected", 0, "EngCalc- CYVELOR Tech")
@@ -1431,6 +1435,8 @@ Public Class frmMain
                 strUnitsCSVorig = DecryptText(rec1.Fields.Item(37).Value, passwd_unit)
                 strUnitsCSVmetnus = DecryptText(rec1.Fields.Item(38).Value, passwd_unit)
             End If
+            id_metric = DecryptText(rec1.Fields.Item(38).Value, passwd_unit)
+            id_us = DecryptText(rec1.Fields.Item(39).Value, passwd_unit)
             rec2 = New Recordset
             Dim i, j As Integer
             Try
@@ -1471,11 +1477,6 @@ Public Class frmMain
             Catch exp As Exception
                 MsgBox(exp.Message)
             End Try
-            ' Leaves the shared connection con closed once the unit names are read. Later queries
-            ' in this form use the same con object.
-            If Not con.State = ConnectionState.Closed Then
-                con.Close()
-            End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -1552,9 +1553,6 @@ Public Class frmMain
             formula.Text = Trim(lstMain.Text)
             formula.Label1.Text = Trim(lstMain.Text)
             formula.lbltitle.Text = Trim(lstMain.Text)
-            If Not con.State = ConnectionState.Closed Then
-                con.Close()
-            End If
         Catch ex As Exception
             MsgBox(ex.Message)
 
@@ -1627,9 +1625,6 @@ Public Class frmMain
             formula.Text = Trim(lstMain.Text)
             formula.Label1.Text = Trim(lstMain.Text)
             formula.lbltitle.Text = Trim(lstMain.Text)
-            If Not con.State = ConnectionState.Closed Then
-                con.Close()
-            End If
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
