@@ -842,8 +842,8 @@ Public Class Equation_Solver
     End Sub
 
     Private Sub mnu_Currency_Click()
-        If Not (FuncClass.Connected) Then
-            FuncClass.Connect()
+        If Not (Initialize_App.Connected) Then
+            Initialize_App.Connect()
         End If
         Dim frmCurr As New Webmoney
         frmCurr.Show()

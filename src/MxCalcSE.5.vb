@@ -398,8 +398,8 @@ Handler: ' Error-handling routine.
 
         ' Connects only when not already connected, so opening the converter again does not
         ' reconnect. If Connect fails in release builds, the form is not shown.
-        If Not FuncClass.Connected Then
-            FuncClass.Connect()
+        If Not Initialize_App.Connected Then
+            Initialize_App.Connect()
         End If
 
         ' Each call creates and shows a new form, so repeated picks open separate windows.

@@ -602,8 +602,8 @@ Partial Public Class MxCalcSE
             Category = 7
 
             ' Connects only when not already connected, so repeated visits reuse the connection.
-            If Not FuncClass.Connected Then
-                FuncClass.Connect()
+            If Not Initialize_App.Connected Then
+                Initialize_App.Connect()
             End If
 
             If Not bool_Unit Then
