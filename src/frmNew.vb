@@ -8,6 +8,7 @@ Public Class frmNew
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
         'Add any initialization after the InitializeComponent() call
     End Sub
@@ -64,7 +65,7 @@ Public Class frmNew
         cbProp1 = cbProperty.SelectedValue.ToString
         ' Remembered for the duplicate check and base unit lookup when Add is pressed. Unit mode
         ' depends on a property having been selected first.
-        cbProp_newid = cbProp1
+        cbProp_newid = SID(cbProp1)
         ' rec1 is shared, so it is closed if open (State 0 means closed) before being reopened.
         If rec1.State = 0 Then
         Else
@@ -330,9 +331,10 @@ Public Class frmNew
             rec1.Fields(0).Value = strID
             rec1.Fields(1).Value = encUnit
             rec1.Fields(4).Value = "0"
-            rec1.Fields(3).Value = cbProperty.SelectedValue.ToString
-            ' The base unit box must hold a unit name, not a blank or a number.
-            If Len(Trim(cbUnit.Text)) = 0 Or IsNumeric(cbUnit.Text) Then
+            rec1.Fields(3).Value = SID(cbProperty.SelectedValue.ToString)
+            ' The base unit box must hold a unit picked from its list, not a blank, a number or
+            ' the "Select Base Unit" prompt.
+            If Len(Trim(cbUnit.Text)) = 0 Or IsNumeric(cbUnit.Text) Or cbUnit.SelectedIndex < 0 Then
                 MsgBox("Select a Property from the list Below", MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
                 txtUnitValue.Focus()
                 Exit Sub
@@ -351,10 +353,9 @@ Public Class frmNew
             Dim dblBaseUnit1 As String
             dblBaseUnit1 = CStr(rec2.Fields(2).Value)
             ' The new unit's factor is stored relative to the property's base: the entered factor
-            ' divided by the chosen unit's stored factor. For example, entering 500 against a unit
-            ' stored as 1000 gives 0.5. A stored factor of 0 gives Infinity rather than an
-            ' exception.
-            dblUnitVal = CDbl(txtUnitValue.Text) / CDbl(dblBaseUnit1)
+            ' (new units in one chosen unit) times the chosen unit's stored factor, an expression.
+            ' For example, entering 0.5 against a unit stored as 1000 gives 500.
+            dblUnitVal = CDbl(txtUnitValue.Text) * (New clsExpressionParser).ParseExpression(dblBaseUnit1, DegRadMode.Radian)
             rec1.Fields(2).Value = CStr(dblUnitVal)
             rec1.Update()
 
@@ -366,7 +367,7 @@ Public Class frmNew
             rec4.Fields(0).Value = strID
             rec4.Fields(1).Value = encUnit
             rec4.Fields(4).Value = "0"
-            rec4.Fields(3).Value = cbProperty.SelectedValue.ToString
+            rec4.Fields(3).Value = SID(cbProperty.SelectedValue.ToString)
             rec4.Fields(2).Value = CStr(dblUnitVal)
             rec4.Update()
 

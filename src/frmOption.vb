@@ -27,6 +27,7 @@ Public Class frmoption
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        FitScreen(Me)
 
         ' The arrow buttons are built here rather than in InitializeComponent, and must come after
         ' it because IList1 is filled there. Each takes an image pair from IList1 for its normal
@@ -301,7 +302,7 @@ Public Class frmoption
             End While
 
             Me.lst1.DataSource = x1
-            x1.Clear()
+            x1 = New ArrayList
             rec1.Close()
 
             rec2 = New Recordset
@@ -466,7 +467,8 @@ Public Class frmoption
             If (bytflgIndex = 1) Then  ' for formula 
 
                 Dim id As String
-                ' Every tbMain row whose GID equals the group selected in the combo is flagged.
+                ' Every tbMain row whose GID equals SID of the group selected in the combo is
+                ' flagged, the key the lists were loaded by.
                 id = CType(cbProperty1.SelectedValue, String)
 
                 If rec2.State = ObjectStateEnum.adStateClosed Then
@@ -474,7 +476,7 @@ Public Class frmoption
                     rec2.Close()
                 End If
                 rec2 = New Recordset
-                rec2.Open("select * from tbMain where GID = '" + SqlQuote(id) + "'", con, LockType.adLockOptimistic, CommandType.Text)
+                rec2.Open("select * from tbMain where GID = '" + SqlQuote(SID(id)) + "'", con, LockType.adLockOptimistic, CommandType.Text)
                 While rec2.EOF = False
 
                     rec2.Fields(49).Value = "1"
@@ -677,7 +679,7 @@ Public Class frmoption
                     rec2.Close()
                 End If
                 rec2 = New Recordset
-                rec2.Open("select * from tbMain where GID = '" + SqlQuote(id) + "'", con, LockType.adLockOptimistic, CommandType.Text)
+                rec2.Open("select * from tbMain where GID = '" + SqlQuote(SID(id)) + "'", con, LockType.adLockOptimistic, CommandType.Text)
                 While rec2.EOF = False
 
                     rec2.Fields(49).Value = "0"
