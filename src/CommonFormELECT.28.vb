@@ -395,7 +395,6 @@ Partial Public Class CommonFormELECT
         ComboBox3.Items.Add("0.93")
         ComboBox3.Items.Add("0.94")
         ComboBox3.Items.Add("0.95")
-        ComboBox3.Items.Add("0.95")
         ComboBox3.Items.Add("0.96")
         ComboBox3.Items.Add("0.97")
         ComboBox3.Items.Add("0.98")

@@ -156,6 +156,7 @@ Partial Public Class CommonFormELECT
             End If
         Catch
         End Try
+        FitScreen(Me)
         ' This is set only after the first layout, so Resize events raised while the form is built
         ' return early and do not run a second layout.
         bool_Intialize = True

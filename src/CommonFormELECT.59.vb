@@ -137,7 +137,7 @@ Partial Public Class CommonFormELECT
             Exit Sub
         End If
         ' Index 0 gives 0.0001 and index 1 gives 0. From there the values rise toward 1.0 at index
-        ' 102, and any other index leaves uc at 0.
+        ' 101, and any other index leaves uc at 0.
         Vwire = cboval3.SelectedIndex
         Select Case Vwire
             Case 0
@@ -335,16 +335,14 @@ Partial Public Class CommonFormELECT
             Case 96
                 uc = 0.95
             Case 97
-                uc = 0.95
-            Case 98
                 uc = 0.96
-            Case 99
+            Case 98
                 uc = 0.97
-            Case 100
+            Case 99
                 uc = 0.98
-            Case 101
+            Case 100
                 uc = 0.99
-            Case 102
+            Case 101
                 uc = 1.0
         End Select
         If cboval4.Text = Nothing Then

@@ -120,7 +120,7 @@ Partial Public Class CommonFormELECT
                         Else
                             ' Index 0 gives 0.0001 and index 1 gives 0. Between indices 2 and 96,
                             ' pct is (index - 1) / 100, so index 12 gives 0.11. Entries above 96
-                            ' take the listed values, up to 1 at index 102.
+                            ' take the listed values, up to 1 at index 101.
                             Vwire = cboval3.SelectedIndex
                             If Vwire = 0 Then
                                 pct = 0.0001
@@ -317,16 +317,14 @@ Partial Public Class CommonFormELECT
                             ElseIf Vwire = 96 Then
                                 pct = 0.95
                             ElseIf Vwire = 97 Then
-                                pct = 0.95
-                            ElseIf Vwire = 98 Then
                                 pct = 0.96
-                            ElseIf Vwire = 99 Then
+                            ElseIf Vwire = 98 Then
                                 pct = 0.97
-                            ElseIf Vwire = 100 Then
+                            ElseIf Vwire = 99 Then
                                 pct = 0.98
-                            ElseIf Vwire = 101 Then
+                            ElseIf Vwire = 100 Then
                                 pct = 0.99
-                            ElseIf Vwire = 102 Then
+                            ElseIf Vwire = 101 Then
                                 pct = 1
                             End If
                             If cboval4.Text = vbNullString Then

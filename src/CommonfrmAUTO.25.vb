@@ -324,6 +324,7 @@ Public Sub Controls_declaration()
 
         End Try
         '-----------------------------------S1-----------------------------------
+        FitScreen(Me)
         bool_Intialize = True
         Call preferencefun()
         flgtemp_auto = 0

@@ -223,11 +223,6 @@ Partial Public Class CommonfrmAUTO
         txtValues0.Text = ""
         txtValues1.Text = ""
         txtValues2.Text = ""
-        txtValues3.Text = ""
-        txtValOP0.Text = ""
-        txtValOP1.Text = ""
-        txtValOP2.Text = ""
-        txtValOP3.Text = ""
 
         txtValuesN0.Text = ""
         txtValuesN1.Text = ""
