@@ -292,6 +292,15 @@ Partial Public Class CommonFormELECT
         End If
     End Sub
     ''' <summary>
+    ''' A value typed anew into a field replaces the one taken through the unit list for it.
+    ''' </summary>
+    Private Sub txtValues_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues0.TextChanged, txtValues1.TextChanged, txtValues2.TextChanged, txtValues3.TextChanged
+        If sender Is txtValues0 Then cnv1 = Nothing
+        If sender Is txtValues1 Then cnv2 = Nothing
+        If sender Is txtValues2 Then cnv3 = Nothing
+        If sender Is txtValues3 Then cnv4 = Nothing
+    End Sub
+    ''' <summary>
     ''' Computes the etched-trace values from the three inputs and the etch item chosen in cboval0.
     ''' arrFieldValues slots 3-6 feed txtValOP0-txtValOP3 in that order.
     ''' </summary>

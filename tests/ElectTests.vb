@@ -22,6 +22,13 @@ Public Class ElectTests
         Assert.True(Math.Abs(CDbl(box.Text) - expected) <= Math.Abs(expected) * 0.000000001, expected & " <> " & box.Text)
     End Sub
 
+    ''' <summary>A tap on a field: it takes the focus (its GotFocus runs even when Xvfb gives the screen no input focus).</summary>
+    Private Shared Sub TapField(ByVal box As TextBox)
+        box.Focus()
+        GetType(Control).GetMethod("OnGotFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {EventArgs.Empty})
+        Pump()
+    End Sub
+
     Private Shared Sub VoltageDropInputs(ByVal f As CommonFormELECT, ByVal length As String)
         Pick(f.cboval0, "COPPER")
         Pick(f.cboval1, "10 AWG")
@@ -264,6 +271,97 @@ Public Class ElectTests
                        f.txtValues3.Text = "10"
                        Tap(f.MenuItem1)
                        Near(11.5570087126055, f.txtValOP0)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScreenCommands()
+        Fresh()
+        RunProgram(Sub()
+                       Dim f As CommonFormELECT = Open(Of CommonFormELECT)("Electrical", "Voltage Drop Calculator")
+                       VoltageDropInputs(f, "")
+                       Tap(f.MenuItem1)
+                       Assert.Contains("Please enter a value first", Messages)
+                       ' Length typed on the keypad, then taken in ft through the unit list.
+                       TapField(f.txtValues0)
+                       Assert.True(f.Pnlkeybrdnew.Visible)
+                       For Each k As Control In {f.but_1, f.but_0, f.but_0}
+                           Tap(k)
+                       Next
+                       Tap(f.but_uconv)
+                       f.lstbox.SelectedIndex = f.lstbox.FindStringExact("ft")
+                       Tap(f.unitok)
+                       Assert.Contains("100 ft=30.48 m", Messages)
+                       Assert.Equal("1-way circuit length(ft)", f.lblValues4.Text)
+                       Tap(f.MenuItem1)
+                       Near(4.81695568400771, f.txtValOP0)
+                       ' Save twice under one name: the second report is appended.
+                       Dim name As String = "elect-" & Guid.NewGuid().ToString("N")
+                       For i As Integer = 1 To 2
+                           Tap(f.MenuItem2)
+                           Assert.Equal("Voltage Drop Calculator", f.TextBox3.Text)
+                           f.TextBox3.Text = name
+                           Tap(f.Buttonsave)
+                       Next
+                       Dim report As String = File.ReadAllText("/My Documents/" & name & ".txt")
+                       File.Delete("/My Documents/" & name & ".txt")
+                       Assert.StartsWith("Voltage Drop Calculator", report)
+                       Assert.Contains("1-way circuit length(ft) = 100", report)
+                       Assert.Contains("Voltage drop (V) = " & f.txtValOP0.Text, report)
+                       Assert.Equal(2, report.Split({"Inputs :"}, StringSplitOptions.None).Length - 1)
+                       Tap(f.MenuItem3)
+                       Assert.Equal({"", ""}, {f.txtValues0.Text, f.txtValOP0.Text})
+                       ' Options: no input panel on focus.
+                       f.TabControl1.SelectedIndex = 0
+                       Tap(f.MenuItem5)
+                       Assert.True(f.pnl_options.Visible, "options")
+                       f.option_n.Checked = True
+                       Tap(f.OptionOK)
+                       Assert.False(f.pnl_options.Visible)
+                       TapField(f.txtValues1)
+                       Assert.False(f.Pnlkeybrdnew.Visible)
+                       Tap(f.MenuItem5)
+                       f.option_y.Checked = True
+                       Tap(f.OptionOK)
+                       TapField(f.txtValues1)
+                       Assert.True(f.Pnlkeybrdnew.Visible)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewEntryReplacesUnitListValue()
+        Fresh()
+        RunProgram(Sub()
+                       Dim f As CommonFormELECT = Open(Of CommonFormELECT)("Electrical", "Voltage Drop Calculator")
+                       VoltageDropInputs(f, "100")
+                       TapField(f.txtValues0)
+                       Tap(f.but_uconv)
+                       f.lstbox.SelectedIndex = f.lstbox.FindStringExact("ft")
+                       Tap(f.unitok)
+                       Assert.Contains("100 ft=30.48 m", Messages)
+                       f.txtValues0.Text = "200"
+                       Tap(f.MenuItem1)
+                       ' 200 m, not the 100 ft taken through the list
+                       Near(31.6073207612054, f.txtValOP0)
+                       f.Close()
+
+                       Dim a As CommonfrmAUTO = Open(Of CommonfrmAUTO)("Automotive", "Highway Crosswind")
+                       a.txtValues0.Text = "0"
+                       a.txtValues1.Text = "90"
+                       TapField(a.txtValues2)
+                       Tap(a.but_1)
+                       Tap(a.but_0)
+                       Tap(a.but_uconv)
+                       a.lstbox.SelectedIndex = a.lstbox.FindStringExact("mph")
+                       Tap(a.unitok)
+                       Assert.Contains("10 mph=16.09344 km/h", Messages)
+                       Tap(a.MenuItem1)
+                       Near(16.09344, a.txtValOP1)
+                       a.TabControl1.SelectedIndex = 0
+                       a.txtValues2.Text = "20"
+                       Tap(a.MenuItem1)
+                       ' 20 km/h is 12.43 mph, rounded to 12 mph
+                       Near(19.312128, a.txtValOP1)
                    End Sub)
     End Sub
 End Class
