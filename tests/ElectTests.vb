@@ -364,4 +364,83 @@ Public Class ElectTests
                        Near(19.312128, a.txtValOP1)
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CrosswindSidesAndReport()
+        Fresh()
+        RunProgram(Sub()
+                       Dim f As CommonfrmAUTO = Open(Of CommonfrmAUTO)("Automotive", "Highway Crosswind")
+                       f.txtValues0.Text = "200"
+                       f.txtValues1.Text = "20"
+                       f.txtValues2.Text = "100"
+                       Tap(f.MenuItem1)
+                       ' Wind from straight behind: from the left, a gain of the whole 62 mph
+                       Assert.Equal({"left", "gain"}, {f.txtValOP0.Text, f.txtValOP2.Text})
+                       Near(99.779328, f.txtValOP3)
+                       Dim name As String = "auto-" & Guid.NewGuid().ToString("N")
+                       Tap(f.MenuItem2)
+                       Assert.Equal("Highway Crosswind", f.TextBox3.Text)
+                       f.TextBox3.Text = name
+                       Tap(f.Buttonsave)
+                       Dim report As String = File.ReadAllText("/My Documents/" & name & ".txt")
+                       File.Delete("/My Documents/" & name & ".txt")
+                       Assert.StartsWith("Highway Crosswind", report)
+                       Assert.Contains("Wind Speed (km/h) = 100", report)
+                       Assert.Contains("Highway Forward Speed (km/h) = gain" & vbCrLf & " = " & f.txtValOP3.Text, report)
+                       Tap(f.MenuItem3)
+                       Assert.Equal({"", ""}, {f.txtValues2.Text, f.txtValOP3.Text})
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ErrorMessages()
+        Fresh()
+        RunProgram(Sub()
+                       Dim f As CommonFormELECT = Open(Of CommonFormELECT)("Electrical", "Voltage Drop Calculator")
+                       Tap(f.MenuItem1)
+                       VoltageDropInputs(f, "abc")
+                       Tap(f.MenuItem1)
+                       Assert.Equal({"First,select the item ", "Invalid input"}, Messages.GetRange(1, 2).ToArray())
+                       f.Close()
+                       f = Open(Of CommonFormELECT)("Electrical", "Board Etch Run Impedance")
+                       TapField(f.txtValues0)
+                       Tap(f.but_4)
+                       Tap(f.but_uconv)
+                       Assert.Equal("Base unit does not exist", Messages(3))
+                       f.Close()
+                       Dim a As CommonfrmAUTO = Open(Of CommonfrmAUTO)("Automotive", "Total Dynamic Head")
+                       Tap(a.MenuItem1)
+                       Assert.Equal("Please select a value first", Messages(4))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub USUnitLists()
+        Fresh()
+        RunProgram(Sub()
+                       Dim settings As frmMainSettings
+                       Try
+                           Tap(Screen(Of frmMain)().MenuItem7)
+                           settings = Screen(Of frmMainSettings)()
+                           settings.radio_us.Checked = True
+                           Tap(settings.ButtonOK)
+                           Dim f As CommonfrmAUTO = Open(Of CommonfrmAUTO)("Automotive", "Total Dynamic Head")
+                           Assert.Equal("Pump Flow Rate (gpm)", f.lblValues2.Text)
+                           Assert.Equal("Total Dynamic Head TDH (ft)", f.lblValO1.Text)
+                           Pick(f.cboval0, "Plastic")
+                           f.txtValues0.Text = "100"
+                           f.txtValues1.Text = "2"
+                           f.txtValues2.Text = "100"
+                           f.txtValues3.Text = "10"
+                           Tap(f.MenuItem1)
+                           ' Hazen-Williams, C = 150: 10 ft plus the friction head
+                           Near(26.9144934729491, f.txtValOP0)
+                       Finally
+                           Tap(Screen(Of frmMain)().MenuItem7)
+                           settings = Screen(Of frmMainSettings)()
+                           settings.radio_metric.Checked = True
+                           Tap(settings.ButtonOK)
+                       End Try
+                   End Sub)
+    End Sub
 End Class
