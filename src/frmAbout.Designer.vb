@@ -10,6 +10,7 @@ Partial Class frmAbout
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
         'Add any initialization after the InitializeComponent() call
 

@@ -16,6 +16,7 @@ Public Class frmLicense
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
         'Add any initialization after the InitializeComponent() call
 

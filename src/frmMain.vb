@@ -453,6 +453,8 @@ Public Class frmMain
         End Try
         ' The record is found from the text copied into lblDisplay, not from the list index.
         as2 = Trim(lblDisplay.Text)
+        ' With no item selected, value stays empty and fun_mainlaunch says so.
+        If lstMain.SelectedItem Is Nothing Then Exit Sub
 
         ' For constants groups the title is looked up in tbConstMenu first, then in tbMain. The
         ' lookup is by title, so if two rows share a title the first row returned decides the ID.
@@ -475,8 +477,7 @@ Public Class frmMain
         Else
             ' These four titles map to fixed values instead of a tbMain lookup. 865 opens Ohm's
             ' Law below. 1000, 1001 and 105 match no fixed branch, so they go to the ID lookup in
-            ' tbMain. With no item selected, SelectedItem.ToString throws, and the Try in
-            ' fun_mainlaunch ends the launch with nothing opened.
+            ' tbMain.
             If lstMain.SelectedItem.ToString() = "Ohm's Law Factors With Power" Then
                 value = 865
             ElseIf lstMain.SelectedItem.ToString() = "Tubing Wall Thickness(Barlow's)" Then
@@ -1668,7 +1669,7 @@ Public Class frmMain
             ' Every method that opens another window sets flap11 to 1, and Activated sets it back
             ' to 0. Closing this form while it is the active window ends the application.
             If flap11 = 0 Then
-                Application.Exit()
+                Application.ExitThread()
             End If
         Catch
         End Try

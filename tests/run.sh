@@ -3,12 +3,12 @@
 # (240x320, like the device) and prints "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
-dotnet build tests/EngCalc.Tests.vbproj -nologo -v q || exit 1
-export MONO_IOMAP=all MONO_REGISTRY_PATH="$(mktemp -d)"
+dotnet build tests/EngCalc.Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
+export MONO_IOMAP=all
 mkdir -p "/My Documents"
 results="$(mktemp -d)/results.xml"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-xvfb-run -a -s "-screen 0 240x320x24" mono "$runner" tests/bin/Debug/net48/EngCalc.Tests.dll \
+HOME="$(mktemp -d)" xvfb-run -a -s "-screen 0 240x320x24" mono "$runner" tests/bin/Debug/net48/EngCalc.Tests.dll \
   -noshadow -parallel none -xml "$results"
 status=$?
 if [ -f "$results" ]; then
