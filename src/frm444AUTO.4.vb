@@ -32,6 +32,7 @@ Partial Public Class frm444AUTO
             End If
         Catch
         End Try
+        FitScreen(Me)
 
         ' This is set only after the first layout, so Resize events raised during load do no
         ' relayout of their own.

@@ -370,6 +370,7 @@ Partial Public Class frm444ELECT
 aa:
         Catch
         End Try
+        FitScreen(Me)
         bool_Intialize = True
         '------------Preference form colors function-------------------------
         preferencefun()

@@ -224,7 +224,7 @@ Partial Public Class frm444ELECT
                         End If
                         txtValues2.Text = Ans_Format_function(output_converted(1))
                     ElseIf IsNumeric(uval_converted(0)) = True And IsNumeric(uval_converted(1)) = True And IsNumeric(uval_converted(3)) = True Then
-                        If GlVal = 434 Then Iput3 = (CDbl(uval_converted(3)) + CDbl(uval_converted(1))) / (uval_converted(0) - uval_converted(3))
+                        If GlVal = 434 Then Iput3 = CDbl(uval_converted(3)) * CDbl(uval_converted(1)) / (uval_converted(0) - uval_converted(3))
                         If GlVal = 437 Then Iput3 = (uval_converted(0) - uval_converted(1)) / (uval_converted(3))
                         ' In the 454 relation, u0, u2 and u3 appear only as the product u0·u2·u3,
                         ' which equals H/(2π√(1−H²)). So each of the three is solved by the same

@@ -5,6 +5,7 @@ Partial Public Class frmMainSettings
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
         'Add any initialization after the InitializeComponent() call
 
