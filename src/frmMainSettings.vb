@@ -123,6 +123,9 @@ Partial Public Class frmMainSettings
 
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
 
+        ' The main menu reads strunitmode for the next screen's unit lists, so the unit choice
+        ' made here is undone; the screens take the other values from the *_status values.
+        strunitmode = us_met_status
         Me.Close()
 
     End Sub
