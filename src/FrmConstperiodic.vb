@@ -22,6 +22,11 @@ Public Class FrmConstperiodic
         cbotype = New ComboBox
         Label1 = New TextBox
         DataGrid1 = New DataGrid
+        FitScreen(Me)
+        ' The device keeps a form at full screen, so the ClientSize the layouts set (240x293 in
+        ' portrait) leaves it at the size the Load, Resize and grid width checks look for.
+        Me.MinimumSize = Me.Size
+        Me.MaximumSize = Me.Size
 
     End Sub
 
@@ -127,8 +132,8 @@ Public Class FrmConstperiodic
 
             'open recordset for the Autoflow table
             rec1 = New adoce.Recordset
-            ' rec1 supplies the value for the first column of each grid row, and rec2 supplies the
-            ' second.
+            ' rec1 supplies the column name for the first column of each grid row, and rec2 the
+            ' value for the second.
             rec1.Open("select * from " & registry.tablename & " where Material =  Material and Type =  Type ", con)
 
             rec2 = New adoce.Recordset
@@ -150,8 +155,8 @@ Public Class FrmConstperiodic
 
                 Dim r As DataRow = dt.NewRow()
 
-                r(0) = rec1.Fields(i)
-                r(1) = rec2.Fields(i)
+                r(0) = rec1.Fields(i).Name
+                r(1) = rec2.Fields(i).Value
                 dt.Rows.Add(r)
                 DataGrid1.DataSource = dt
 
@@ -533,14 +538,12 @@ Public Class FrmConstperiodic
         ' message box.
         lblchem.Location = New Point(0, 32)
         lblchem.Size = New Size(116, 20)
-        lblchem.Text = "Chem Name"
 
         cbochem.Location = New Point(120, 30)
         cbochem.Size = New Size(120, 22)
 
         lbltype.Location = New Point(0, 54)
         lbltype.Size = New Size(116, 20)
-        lbltype.Text = "Type"
 
         cbotype.Location = New Point(120, 54)
         cbotype.Size = New Size(120, 22)
@@ -705,7 +708,6 @@ Public Class FrmConstperiodic
         ' Initial landscape layout. It does the same steps as Potrait with the 320-wide sizes.
         lblchem.Location = New Point(0, 32)
         lblchem.Size = New Size(170, 20)
-        lblchem.Text = "Chem Name"
         lblchem.TextAlign = ContentAlignment.TopRight
 
 
@@ -714,7 +716,6 @@ Public Class FrmConstperiodic
 
         lbltype.Location = New Point(0, 54)
         lbltype.Size = New Size(170, 20)
-        lbltype.Text = "Type"
         lbltype.TextAlign = ContentAlignment.TopRight
 
 
@@ -876,14 +877,12 @@ Public Class FrmConstperiodic
         ' swallowed without a message.
         lblchem.Location = New Point(0, 32)
         lblchem.Size = New Size(112, 20)
-        lblchem.Text = "Chem Name"
 
         cbochem.Location = New Point(114, 30)
         cbochem.Size = New Size(126, 22)
 
         lbltype.Location = New Point(0, 54)
         lbltype.Size = New Size(112, 20)
-        lbltype.Text = "Type"
 
         cbotype.Location = New Point(114, 54)
         cbotype.Size = New Size(126, 22)

@@ -94,6 +94,11 @@ Public Class FrmMultiValues
         cbval15 = New ComboBox
         lblValues15 = New Label
         DataGrid1 = New DataGrid
+        FitScreen(Me)
+        ' The device keeps a form at full screen, so the ClientSize the layouts set (240x295 in
+        ' portrait) leaves it at the size the Load, Resize and scroll checks look for.
+        Me.MinimumSize = Me.Size
+        Me.MaximumSize = Me.Size
     End Sub
 #End Region
     ''' <summary>
