@@ -4,7 +4,7 @@
 set -u
 cd "$(dirname "$0")/.."
 dotnet build tests/EngCalc.Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
-export MONO_IOMAP=all
+export MONO_IOMAP=all FONTCONFIG_FILE="$PWD/stubs/tahoma.conf"
 mkdir -p "/My Documents"
 results="$(mktemp -d)/results.xml"
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
