@@ -487,6 +487,7 @@ Partial Public Class CommonFormELECT
 
         Potraitresize_Panelnokey()
         fun240N400()
+        bool_Potrait = True
     End Sub
     ''' <summary>
     ''' Landscape version of Potrait_resize. The ids and branches must stay in step with it.
@@ -562,5 +563,6 @@ Partial Public Class CommonFormELECT
 
         landscaperesize_Panelnokey()
         fun240N400Land()
+        bool_LandScape = True
     End Sub
 End Class

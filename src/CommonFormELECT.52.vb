@@ -176,6 +176,7 @@ Partial Public Class CommonFormELECT
         Me.Controls.Add(pnltitle)
         Potrait_Panelnokey() '             for No  option
         Call fun240N400()
+        bool_Potrait = True
     End Sub
     ''' <summary>
     ''' Landscape version of Potrait: 320 wide, and the entry panel is 127 tall instead of 208.
@@ -249,6 +250,7 @@ Partial Public Class CommonFormELECT
 
         landscape_Panelnokey() '             for No  option
         Call fun240N400Land()
+        bool_LandScape = True
     End Sub
     ''' <summary>
     ''' Square version, 224 wide. It uses the same order as Potrait and LandScape: options, layout,

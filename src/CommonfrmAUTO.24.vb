@@ -82,6 +82,7 @@ Partial Public Class CommonfrmAUTO
 
         Potrait_Panelnokey()
         fun240N400()
+        bool_Potrait = True
 
 
     End Sub
@@ -155,6 +156,7 @@ Partial Public Class CommonfrmAUTO
 
         Potraitresize_Panelnokey()
         fun240N400()
+        bool_Potrait = True
     End Sub
 
     ''' <summary>
@@ -222,6 +224,7 @@ Partial Public Class CommonfrmAUTO
         Me.Controls.Add(pnltitle)
         landscape_Panelnokey()
         fun240N400Land()
+        bool_LandScape = True
     End Sub
 
     ''' <summary>
@@ -292,6 +295,7 @@ Partial Public Class CommonfrmAUTO
 
 
         fun240N400Land()
+        bool_LandScape = True
     End Sub
 
     ''' <summary>

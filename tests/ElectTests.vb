@@ -341,7 +341,7 @@ Public Class ElectTests
                        Assert.Contains("100 ft=30.48 m", Messages)
                        f.txtValues0.Text = "200"
                        Tap(f.MenuItem1)
-                       ' 200 m, not the 100 ft taken through the list
+                       ' 200 m, as after Clear, not the 100 ft taken through the list
                        Near(31.6073207612054, f.txtValOP0)
                        f.Close()
 
