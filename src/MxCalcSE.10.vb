@@ -36,6 +36,12 @@ Partial Public Class MxCalcSE
 
     End Sub
 
+    ' Hiding the unit panel takes the focus out of its boxes, as on the device, so that the keys
+    ' type into the display again in the other modes.
+    Private Sub Panel3_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel3.VisibleChanged
+        If Not Panel3.Visible And (txt_From.Focused Or txt_To.Focused) Then txtVal.Focus()
+    End Sub
+
     Private Sub MxCalcSE_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' The image index is offset: Angle_Type 0 shows image 5 and Dec_Type 0 shows image 2.
         Pic_Angle.Image = ImageList2.Images(Angle_Type + 5)

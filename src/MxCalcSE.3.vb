@@ -349,11 +349,11 @@ Partial Public Class MxCalcSE
 
         ' Only skins 0 and 1 load bitmaps. Any other value leaves both images as Nothing.
         If Module2.Curr_Skin = 0 Then
-            bmp = New Bitmap(Module2.AppPath() & "\Menu.gif")
-            bmp_Pressed = New Bitmap(Module2.AppPath() & "\Menu_Pressed.gif")
+            bmp = New Bitmap(Module2.AppPath() & "/Menu.gif")
+            bmp_Pressed = New Bitmap(Module2.AppPath() & "/Menu_Pressed.gif")
         ElseIf Module2.Curr_Skin = 1 Then
-            bmp = New Bitmap(Module2.AppPath() & "\Menu1.gif")
-            bmp_Pressed = New Bitmap(Module2.AppPath() & "\Menu_Pressed1.gif")
+            bmp = New Bitmap(Module2.AppPath() & "/Menu1.gif")
+            bmp_Pressed = New Bitmap(Module2.AppPath() & "/Menu_Pressed1.gif")
         End If
 
         int_Height = 50

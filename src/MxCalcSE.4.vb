@@ -51,11 +51,11 @@ Partial Public Class MxCalcSE
         ' Only skins 0 and 1 load images. For any other Curr_Skin value the bitmaps stay Nothing
         ' and Copy returns Nothing for each key.
         If Curr_Skin = 0 Then
-            bmp = New Bitmap(AppPath() & "\Function.gif")
-            bmp1 = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            bmp = New Bitmap(AppPath() & "/Function.gif")
+            bmp1 = New Bitmap(AppPath() & "/FunctionPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            bmp = New Bitmap(AppPath() & "\Function1.gif")
-            bmp1 = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            bmp = New Bitmap(AppPath() & "/Function1.gif")
+            bmp1 = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
         Dim X As Integer = _x
         Dim Y As Integer = _y
@@ -94,11 +94,11 @@ Partial Public Class MxCalcSE
     Public Sub LandScape_Function_Button(ByVal _x As Integer, ByVal _y As Integer, ByVal _width As Integer, ByVal _height As Integer, ByVal left As Integer, ByVal top As Integer, ByVal arr() As String)
         Dim bmp, bmp1 As Bitmap
         If Curr_Skin = 0 Then
-            bmp = New Bitmap(AppPath() & "\Function.gif")
-            bmp1 = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            bmp = New Bitmap(AppPath() & "/Function.gif")
+            bmp1 = New Bitmap(AppPath() & "/FunctionPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            bmp = New Bitmap(AppPath() & "\Function1.gif")
-            bmp1 = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            bmp = New Bitmap(AppPath() & "/Function1.gif")
+            bmp1 = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
         Dim X As Integer = _x
         Dim Y As Integer = _y
@@ -137,11 +137,11 @@ Partial Public Class MxCalcSE
         Try
             Dim bmp, bmp1 As Bitmap
             If Curr_Skin = 0 Then
-                bmp = New Bitmap(AppPath() & "\SquareNormal.gif")
-                bmp1 = New Bitmap(AppPath() & "\SquarePressed.gif")
+                bmp = New Bitmap(AppPath() & "/SquareNormal.gif")
+                bmp1 = New Bitmap(AppPath() & "/SquarePressed.gif")
             ElseIf Curr_Skin = 1 Then
-                bmp = New Bitmap(AppPath() & "\SquareNormal1.gif")
-                bmp1 = New Bitmap(AppPath() & "\SquarePressed1.gif")
+                bmp = New Bitmap(AppPath() & "/SquareNormal1.gif")
+                bmp1 = New Bitmap(AppPath() & "/SquarePressed1.gif")
             End If
             int_Height = 26
             int_Width = 38
@@ -217,11 +217,11 @@ Partial Public Class MxCalcSE
         Try
             Dim bmp, bmp1 As Bitmap
             If Curr_Skin = 0 Then
-                bmp = New Bitmap(AppPath() & "\MxCalc_Potrait.gif")
-                bmp1 = New Bitmap(AppPath() & "\MxCalc_PotraitPressed.gif")
+                bmp = New Bitmap(AppPath() & "/MxCalc_Potrait.gif")
+                bmp1 = New Bitmap(AppPath() & "/MxCalc_PotraitPressed.gif")
             ElseIf Curr_Skin = 1 Then
-                bmp = New Bitmap(AppPath() & "\MxCalc_Potrait1.gif")
-                bmp1 = New Bitmap(AppPath() & "\MxCalc_PotraitPressed1.gif")
+                bmp = New Bitmap(AppPath() & "/MxCalc_Potrait1.gif")
+                bmp1 = New Bitmap(AppPath() & "/MxCalc_PotraitPressed1.gif")
             End If
             int_Height = 26
             int_Width = 38
@@ -309,11 +309,11 @@ Partial Public Class MxCalcSE
         Try
             Dim bmp, bmp1 As Bitmap
             If Curr_Skin = 0 Then
-                bmp = New Bitmap(AppPath() & "\LandScape_Normal.gif")
-                bmp1 = New Bitmap(AppPath() & "\LandScape_Pressed.gif")
+                bmp = New Bitmap(AppPath() & "/LandScape_Normal.gif")
+                bmp1 = New Bitmap(AppPath() & "/LandScape_Pressed.gif")
             ElseIf Curr_Skin = 1 Then
-                bmp = New Bitmap(AppPath() & "\LandScape_Normal1.gif")
-                bmp1 = New Bitmap(AppPath() & "\LandScape_Pressed1.gif")
+                bmp = New Bitmap(AppPath() & "/LandScape_Normal1.gif")
+                bmp1 = New Bitmap(AppPath() & "/LandScape_Pressed1.gif")
             End If
             int_Height = 20
             int_Width = 38

@@ -21,11 +21,12 @@ Partial Public Class MxCalcSE
                 ' evaluation do not carry over.
                 OpenBracketsNo = 0
                 CloseBracketsNo = 0
+                errvalue = 1
                 counter = 1
                 ExpLen = Len(txtVal.Text)
 
                 BracketChecker()
-                ' On a bracket error the expression is left in txtVal unchanged.
+                ' On a bracket error BracketChecker has already put "Invalid Input" in txtVal.
                 If OpenBracketError Or CloseBracketError Then Exit Sub
 
                 ' Finance, statistics and tip expressions go through Validate_String. Every other
@@ -57,6 +58,7 @@ Partial Public Class MxCalcSE
                     ' errvalue goes back to 1 after the message so the next evaluation does not
                     ' inherit it.
                     errvalue = 1
+                    Exit Sub
                 End If
                 If IsNumeric(strVal) Then
                     ' IsParsed is True only on the parser path, so this branch is reached only for
@@ -139,7 +141,7 @@ Partial Public Class MxCalcSE
             ' The sign is dropped before counting, so -12.5 and 12.5 both give 3.
             Return InStr(Math.Abs(dbl), ".")
         Else
-            Return Len(Math.Abs(dbl)) + 1
+            Return Len(CStr(Math.Abs(dbl))) + 1
         End If
 
     End Function
@@ -425,12 +427,12 @@ Partial Public Class MxCalcSE
         Dim newbmp As System.Drawing.Bitmap
         Dim newbmp2 As System.Drawing.Bitmap
         If Curr_Skin = 0 Then
-            newbmp = New System.Drawing.Bitmap(AppPath() & "\MxCalc_Potrait.gif")
-            newbmp2 = New System.Drawing.Bitmap(AppPath() & "\MxCalc_PotraitPressed.gif")
+            newbmp = New System.Drawing.Bitmap(AppPath() & "/MxCalc_Potrait.gif")
+            newbmp2 = New System.Drawing.Bitmap(AppPath() & "/MxCalc_PotraitPressed.gif")
 
         ElseIf Curr_Skin = 1 Then
-            newbmp = New System.Drawing.Bitmap(AppPath() & "\MxCalc_Potrait1.gif")
-            newbmp2 = New System.Drawing.Bitmap(AppPath() & "\MxCalc_PotraitPressed1.gif")
+            newbmp = New System.Drawing.Bitmap(AppPath() & "/MxCalc_Potrait1.gif")
+            newbmp2 = New System.Drawing.Bitmap(AppPath() & "/MxCalc_PotraitPressed1.gif")
         End If
         Tipbtn(0).Visible = True
         Tipbtn(0).Text = "Tip_Menu"
@@ -439,8 +441,8 @@ Partial Public Class MxCalcSE
         Tipbtn(0).BackgroundImage = Copy(newbmp, 164, 43)
         Tipbtn(0).PressedImage = Copy(newbmp2, 164, 43)
 
-        newbmp = New System.Drawing.Bitmap(AppPath() + "\Function.gif")
-        newbmp2 = New System.Drawing.Bitmap(AppPath() + "\FunctionPressed.gif")
+        newbmp = New System.Drawing.Bitmap(AppPath() + "/Function.gif")
+        newbmp2 = New System.Drawing.Bitmap(AppPath() + "/FunctionPressed.gif")
         int_Height = 26
         int_Width = 45
         Tipbtn(1).Visible = False

@@ -255,11 +255,11 @@ Partial Public Class MxCalcSE
         Dim x As Bitmap, y As Bitmap
 
         If Curr_Skin = 0 Then
-            x = New Bitmap(AppPath() & "\Function.gif")
-            y = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            x = New Bitmap(AppPath() & "/Function.gif")
+            y = New Bitmap(AppPath() & "/FunctionPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            x = New Bitmap(AppPath() & "\Function1.gif")
-            y = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            x = New Bitmap(AppPath() & "/Function1.gif")
+            y = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
 
         ReDim Statsbtn(21)

@@ -28,11 +28,11 @@ Partial Public Class MxCalcSE
         ' Only skins 0 and 1 load bitmaps. Any other value leaves vbb and vbb1 as Nothing for the
         ' Copy calls.
         If Curr_Skin = 0 Then
-            vbb = New Bitmap(AppPath() & "\Function.gif")
-            vbb1 = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            vbb = New Bitmap(AppPath() & "/Function.gif")
+            vbb1 = New Bitmap(AppPath() & "/FunctionPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            vbb = New Bitmap(AppPath() & "\Function1.gif")
-            vbb1 = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            vbb = New Bitmap(AppPath() & "/Function1.gif")
+            vbb1 = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
 
         Dim top1, left1 As Integer
@@ -93,11 +93,11 @@ Partial Public Class MxCalcSE
 
         ' Buttons 3–9 take their images from the portrait skin files, not the function skin.
         If Curr_Skin = 0 Then
-            vbb = New Bitmap(AppPath() & "\MxCalc_Potrait.gif")
-            vbb1 = New Bitmap(AppPath() & "\MxCalc_PotraitPressed.gif")
+            vbb = New Bitmap(AppPath() & "/MxCalc_Potrait.gif")
+            vbb1 = New Bitmap(AppPath() & "/MxCalc_PotraitPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            vbb = New Bitmap(AppPath() & "\MxCalc_Potrait1.gif")
-            vbb1 = New Bitmap(AppPath() & "\MxCalc_PotraitPressed1.gif")
+            vbb = New Bitmap(AppPath() & "/MxCalc_Potrait1.gif")
+            vbb1 = New Bitmap(AppPath() & "/MxCalc_PotraitPressed1.gif")
         End If
 
         int_Height = 26
@@ -401,9 +401,10 @@ Partial Public Class MxCalcSE
             strCost = lst_Prop.SelectedValue.ToString
 
             If Len(lbl_From.Text) > 0 And Len(lbl_To.Text) > 0 Then
-                ' These property ids get the temperature formulas. The labels must hold exactly
-                ' these unit strings, or no formula matches and the factor path runs.
-                If strCost = "1117" Or strCost = "1143" Then
+                ' These property ids get the temperature formulas (1008 is Temperature in WinCK).
+                ' The labels must hold exactly these unit strings, or no formula matches and the
+                ' factor path runs.
+                If strCost = "1117" Or strCost = "1143" Or strCost = "1008" Then
                     If strFrom = "°F" Then
                         If strTo = "°F" Then
                             Result = fact1

@@ -55,8 +55,7 @@ Partial Public Class MxCalcSE
     Private MyParser As New clsExpressionParser
     Private func As New FuncClass
     ''' <summary>
-    ''' The leading backslash makes this path start at the file system root, not at the application
-    ''' folder.
+    ''' AppPath() is put before it, so DATA.txt lies beside the program.
     ''' </summary>
     Private path As String = "\DATA.txt"
     Private bmp1 As Bitmap
@@ -135,6 +134,7 @@ Partial Public Class MxCalcSE
         ' path run right after it, so they exist before InitializeComponent.
         MyBase.New()
         InitializeComponent()
+        FitScreen(Me)
     End Sub
 
     ''' <summary>

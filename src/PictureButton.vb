@@ -8,6 +8,11 @@ Public Class PictureButton
     Private _pressedImage As Image
     Private pressed As Boolean
 
+    ' A tap on a key leaves the focus in the box being typed into; the keypads check Focused.
+    Public Sub New()
+        SetStyle(ControlStyles.Selectable, False)
+    End Sub
+
     Public Property PressedImage() As Image
         Get
             Return _pressedImage
