@@ -203,15 +203,16 @@ Public Class FuncClass
     End Function
 
     ''' <summary>
-    ''' Takes the middle positions as stored, with no sorting here. Val_N = 4 averages indices 1 and
-    ''' 2; Val_N = 5 takes index 2.
+    ''' Takes the middle positions of the values in order. Val_N = 4 averages sorted indices 1 and
+    ''' 2; Val_N = 5 takes sorted index 2.
     ''' </summary>
     Public Function Median() As Double
         Try
+            Dim sorted() As Double = CType(stack_stats.Clone(), Double()) : Array.Sort(sorted, 0, Val_N)
             If Val_N Mod 2 = 0 Then
-                Median = (stack_stats(Math.Floor(Val_N / 2)) + stack_stats(Math.Floor(Val_N / 2) - 1)) / 2 : Exit Function
+                Median = (sorted(Math.Floor(Val_N / 2)) + sorted(Math.Floor(Val_N / 2) - 1)) / 2 : Exit Function
             End If
-            Median = stack_stats(Math.Floor(Val_N / 2))
+            Median = sorted(Math.Floor(Val_N / 2))
         Catch
             _Error = True
             Median = 0

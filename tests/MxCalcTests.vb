@@ -312,7 +312,8 @@ Public Class MxCalcTests
                    End Sub)
     End Sub
 
-    ' DATA.txt keeps the statistics data too, and a help topic set by a screen opens the help there.
+    ' DATA.txt keeps the statistics data too (the median takes them in order), and a help topic
+    ' set by a screen opens the help there.
     <Fact>
     Public Sub DataKeptAndHelpOpensAtTheTopic()
         Fresh()
@@ -324,7 +325,7 @@ Public Class MxCalcTests
                        Tap(mx.btnOk)
                        For r As Integer = 1 To 3
                            TapCell(mx.C1FlexGrid1, r)
-                           Keys(mx.PnlStatistics, CStr(r * 2))
+                           Keys(mx.PnlStatistics, {"6", "2", "4"}(r - 1))
                        Next
                        Keys(mx.PnlStatistics, "Stats_0")
                        mx.Close()
@@ -332,6 +333,8 @@ Public Class MxCalcTests
                        mx = OpenMx(False)
                        Keys(mx, "SUMX_SUMX2", "=")
                        Assert.Equal("12", mx.txtVal.Text)
+                       Keys(mx, "SHIFT", "MEAN_MEDIAN", "=")
+                       Assert.Equal("4", mx.txtVal.Text)
                        Mode(mx, 10)
                        Mode(mx, 11)
                        Dim h As frmHelp = Screen(Of frmHelp)()
