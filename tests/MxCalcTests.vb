@@ -51,7 +51,7 @@ Public Class MxCalcTests
     End Sub
 
     Private Function Result(ByVal mx As MxCalcSE, ByVal expr As String) As String
-        mx.txtVal.Text = ""
+        Keys(mx, "CLEAR")
         Type(mx, expr)
         Keys(mx, "=")
         Return mx.txtVal.Text
@@ -64,10 +64,10 @@ Public Class MxCalcTests
         RunProgram(Sub()
                        Dim mx As MxCalcSE = OpenMx()
                        Assert.Equal("14", Result(mx, "2+3*4"))
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "sqrt(") : Type(mx, "16)") : Keys(mx, "=")
                        Assert.Equal("4", mx.txtVal.Text)
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "fact(") : Type(mx, "5)") : Keys(mx, "=")
                        Assert.Equal("120", mx.txtVal.Text)
                        Assert.Equal("Invalid Input", Result(mx, "(2+3"))
@@ -82,17 +82,17 @@ Public Class MxCalcTests
         RunProgram(Sub()
                        Dim mx As MxCalcSE = OpenMx()
                        Mode(mx, 1)
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "sin(") : Type(mx, "30)") : Keys(mx, "=")
                        Assert.Equal("0.5", mx.txtVal.Text)
                        Tap(mx.Pic_Angle)
                        Assert.Equal(1, Angle_Type)
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        mx.txtVal.SelectedText = "sin(pi/6)"
                        Keys(mx, "=")
                        Assert.Equal("0.5", mx.txtVal.Text)
                        Mode(mx, 2)
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "cosh(") : Type(mx, "0)") : Keys(mx, "=")
                        Assert.Equal("1", mx.txtVal.Text)
                    End Sub)
@@ -207,7 +207,7 @@ Public Class MxCalcTests
         Fresh()
         RunProgram(Sub()
                        Dim mx As MxCalcSE = OpenMx()
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "2", "M+", "CLEAR", "3", "M+", "CLEAR", "MR")
                        Assert.Equal("5", mx.txtVal.Text)
                        Keys(mx, "CLEAR", "MID17")
@@ -227,7 +227,7 @@ Public Class MxCalcTests
                        Tap(mx.Pic_Angle)
                        Tap(mx.Pic_Angle)
                        Mode(mx, 1)
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "sin(") : Type(mx, "100)") : Keys(mx, "=")
                        Assert.Equal("1", mx.txtVal.Text)
                    End Sub)
@@ -257,7 +257,7 @@ Public Class MxCalcTests
                        Assert.True(FindKey(mx, "sin(") IsNot Nothing)
                        Assert.Equal(1, Angle_Type)
                        Assert.Equal(Color.FromArgb(128, 128, 128).ToArgb(), mx.BackColor.ToArgb())
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        mx.txtVal.SelectedText = "cos(pi)"
                        Keys(mx, "=")
                        Assert.Equal("-1.0000", mx.txtVal.Text)
@@ -297,7 +297,7 @@ Public Class MxCalcTests
                        Assert.Equal("10", mx.txtVal.Text)
                        Keys(mx, "NZ_nCr") : Type(mx, "2,5)") : Keys(mx, "=")
                        Assert.Equal("Invalid Input", mx.txtVal.Text)
-                       mx.txtVal.Text = ""
+                       Keys(mx, "CLEAR")
                        Keys(mx, "5", "FACT_N", "=")
                        Assert.Equal("120", mx.txtVal.Text)
                        Mode(mx, 7)
