@@ -401,10 +401,9 @@ Partial Public Class MxCalcSE
             strCost = lst_Prop.SelectedValue.ToString
 
             If Len(lbl_From.Text) > 0 And Len(lbl_To.Text) > 0 Then
-                ' These property ids get the temperature formulas (1008 is Temperature in WinCK).
-                ' The labels must hold exactly these unit strings, or no formula matches and the
-                ' factor path runs.
-                If strCost = "1117" Or strCost = "1143" Or strCost = "1008" Then
+                ' These property ids get the temperature formulas. The labels must hold exactly
+                ' these unit strings, or no formula matches and the factor path runs.
+                If strCost = "1117" Or strCost = "1143" Then
                     If strFrom = "°F" Then
                         If strTo = "°F" Then
                             Result = fact1
