@@ -28,11 +28,11 @@ Partial Public Class MxCalcSE
         ' Only skins 0 and 1 load bitmaps. Any other value leaves vbb and vbb1 as Nothing for the
         ' Copy calls.
         If Curr_Skin = 0 Then
-            vbb = New Bitmap(AppPath() & "\Function.gif")
-            vbb1 = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            vbb = New Bitmap(AppPath() & "/Function.gif")
+            vbb1 = New Bitmap(AppPath() & "/FunctionPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            vbb = New Bitmap(AppPath() & "\Function1.gif")
-            vbb1 = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            vbb = New Bitmap(AppPath() & "/Function1.gif")
+            vbb1 = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
 
         Dim top1, left1 As Integer
@@ -93,11 +93,11 @@ Partial Public Class MxCalcSE
 
         ' Buttons 3–9 take their images from the portrait skin files, not the function skin.
         If Curr_Skin = 0 Then
-            vbb = New Bitmap(AppPath() & "\MxCalc_Potrait.gif")
-            vbb1 = New Bitmap(AppPath() & "\MxCalc_PotraitPressed.gif")
+            vbb = New Bitmap(AppPath() & "/MxCalc_Potrait.gif")
+            vbb1 = New Bitmap(AppPath() & "/MxCalc_PotraitPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            vbb = New Bitmap(AppPath() & "\MxCalc_Potrait1.gif")
-            vbb1 = New Bitmap(AppPath() & "\MxCalc_PotraitPressed1.gif")
+            vbb = New Bitmap(AppPath() & "/MxCalc_Potrait1.gif")
+            vbb1 = New Bitmap(AppPath() & "/MxCalc_PotraitPressed1.gif")
         End If
 
         int_Height = 26
