@@ -116,6 +116,8 @@ Public Class CustomizeTests
     Public Sub HiddenFormulaItemLeavesItsGroupsList()
         Fresh()
         RunProgram(Sub()
+                       ' After a launch the database is still open for Customize.
+                       Launch("Electrical", "Voltage Divider")
                        Dim f As frmoption = Customize()
                        Try
                            Tap(f.rbutFormula)
