@@ -5,6 +5,7 @@ Public Class Equation_Solver
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
     End Sub
 
@@ -372,11 +373,11 @@ Public Class Equation_Solver
         'Sub to create command buttons one each key on keypad
         Dim bmp_Button As Bitmap, bmp_Pressed As Bitmap
         If Curr_Skin = 0 Then
-            bmp_Button = New Bitmap(AppPath() & "\Function.gif")
-            bmp_Pressed = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            bmp_Button = New Bitmap(AppPath() & "/Function.gif")
+            bmp_Pressed = New Bitmap(AppPath() & "/FunctionPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            bmp_Button = New Bitmap(AppPath() & "\Function1.gif")
-            bmp_Pressed = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            bmp_Button = New Bitmap(AppPath() & "/Function1.gif")
+            bmp_Pressed = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
 
         ' Index 0 is the list-toggle key inside Panel1; indexes 1 to 16 sit on the form. Clicks
@@ -469,11 +470,11 @@ Public Class Equation_Solver
         Next
 
         If Curr_Skin = 0 Then
-            bmp_Button = New Bitmap(AppPath() & "\MxCalc_Potrait.gif")
-            bmp_Pressed = New Bitmap(AppPath() & "\MxCalc_PotraitPressed.gif")
+            bmp_Button = New Bitmap(AppPath() & "/MxCalc_Potrait.gif")
+            bmp_Pressed = New Bitmap(AppPath() & "/MxCalc_PotraitPressed.gif")
         ElseIf Curr_Skin = 1 Then
-            bmp_Button = New Bitmap(AppPath() & "\MxCalc_Potrait1.gif")
-            bmp_Pressed = New Bitmap(AppPath() & "\MxCalc_PotraitPressed1.gif")
+            bmp_Button = New Bitmap(AppPath() & "/MxCalc_Potrait1.gif")
+            bmp_Pressed = New Bitmap(AppPath() & "/MxCalc_PotraitPressed1.gif")
         End If
 
         'MODE BUTTONS
@@ -713,11 +714,11 @@ Public Class Equation_Solver
 
         Dim bmp_Button As Bitmap, bmp_Pressed As Bitmap
         If Curr_Skin = 0 Then
-            bmp_Button = New Bitmap(AppPath() & "\Menu.gif")
-            bmp_Pressed = New Bitmap(AppPath() & "\Menu_Pressed.gif")
+            bmp_Button = New Bitmap(AppPath() & "/Menu.gif")
+            bmp_Pressed = New Bitmap(AppPath() & "/Menu_Pressed.gif")
         ElseIf Curr_Skin = 1 Then
-            bmp_Button = New Bitmap(AppPath() & "\Menu1.gif")
-            bmp_Pressed = New Bitmap(AppPath() & "\Menu_Pressed1.gif")
+            bmp_Button = New Bitmap(AppPath() & "/Menu1.gif")
+            bmp_Pressed = New Bitmap(AppPath() & "/Menu_Pressed1.gif")
         End If
         Dim X_Horiz, X_Vert, int_Y As Integer
         Dim txt As String

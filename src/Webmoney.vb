@@ -20,6 +20,7 @@ Public Class Webmoney
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        FitScreen(Me)
 
         'Add any initialization after the InitializeComponent() call
 
@@ -66,8 +67,9 @@ Public Class Webmoney
 
         'Build the Yahoo Finance URL for the currency pair
         Const dlimit As String = "http://finance.yahoo.com/d/quotes.csv?f=sl1d1t1c1ohgv&e=.csv&s="
-        ' The pair symbol is the two codes plus "=X". USD and EUR give USDEUR=X.
-        CurrURL = dlimit + fcurrsym + scurrsym + "=X"
+        ' The pair symbol is the two codes plus "=X". USD and EUR give USDEUR=X. The "QuoteURL"
+        ' setting of the program's .config may point the address elsewhere.
+        CurrURL = QuoteAddress(dlimit) + fcurrsym + scurrsym + "=X"
 
         Dim weburl As String
 
@@ -126,7 +128,7 @@ Public Class Webmoney
                     'reading currency values from web
                     wstr = GetcurrencyLatest("USD", CURRARR(i))
                     ' Per the f= list (s, l1, d1, t1, ...), field 0 is the quoted pair symbol,
-                    ' field 1 the last price and field 3 the time.
+                    ' field 1 the last price and field 3 the time. Text fields come in quotes.
                     seperated = wstr.Split(",")
                     ' Characters 4 to 6 of a field like "USDEUR=X", with its leading quote, are
                     ' EUR: index 0 is the quote and 1 to 3 are USD.
@@ -135,7 +137,7 @@ Public Class Webmoney
                     rate = Math.Round(CDbl(seperated(1)), 3)
                     ' Only the first quote's time is used for the "Updated" label.
                     If i = 0 Then
-                        updt_time = DateTime.Parse(seperated(3))
+                        updt_time = DateTime.Parse(seperated(3).Trim(""""c))
                     End If
                     'inserting to table
                     add_data()
@@ -181,7 +183,7 @@ Public Class Webmoney
             rec2 = New InTheHand.AdoceNet.Recordset
             ' Quotes are doubled so that an apostrophe in the symbol can't end the SQL string. The
             ' third column of the row receives the rate.
-            rec2.Open("Select * from tbUnits  where UName = '" & Replace(sym, "'", "''") & "' ", con1, LockType.Optimistic, CommandType.Text)
+            rec2.Open("Select * from tbUnitsnshort  where UName = '" & Replace(sym, "'", "''") & "' ", con1, LockType.Optimistic, CommandType.Text)
             rec2.Update()
             ' A rate that rounds to zero at three places, such as 0.0004, is stored as 1, not 0.
             If rate = "0" Then
@@ -386,11 +388,11 @@ Public Class Webmoney
         Dim int_x, int_y As Integer
         Dim img, img_press As Bitmap
         If Curr_Skin = 0 Then
-            img = New Bitmap(AppPath() & "\Function.gif")
-            img_press = New Bitmap(AppPath() & "\FunctionPressed.gif")
+            img = New Bitmap(AppPath() & "/Function.gif")
+            img_press = New Bitmap(AppPath() & "/FunctionPressed.gif")
         Else
-            img = New Bitmap(AppPath() & "\Function1.gif")
-            img_press = New Bitmap(AppPath() & "\FunctionPressed1.gif")
+            img = New Bitmap(AppPath() & "/Function1.gif")
+            img_press = New Bitmap(AppPath() & "/FunctionPressed1.gif")
         End If
         ReDim btn_Keypad(15)
         For i = 0 To 15
@@ -454,11 +456,11 @@ Public Class Webmoney
             int_x = int_x + 39
         Next
         If Curr_Skin = 0 Then
-            img = New Bitmap(AppPath() & "\MxCalc_Potrait.gif")
-            img_press = New Bitmap(AppPath() & "\MxCalc_PotraitPressed.gif")
+            img = New Bitmap(AppPath() & "/MxCalc_Potrait.gif")
+            img_press = New Bitmap(AppPath() & "/MxCalc_PotraitPressed.gif")
         Else
-            img = New Bitmap(AppPath() & "\MxCalc_Potrait1.gif")
-            img_press = New Bitmap(AppPath() & "\MxCalc_PotraitPressed1.gif")
+            img = New Bitmap(AppPath() & "/MxCalc_Potrait1.gif")
+            img_press = New Bitmap(AppPath() & "/MxCalc_PotraitPressed1.gif")
         End If
         int_height = 26
         int_width = 73
@@ -1057,11 +1059,11 @@ Public Class Webmoney
         Dim sz_txt As String
         Dim img, img_press As Bitmap
         If Curr_Skin = 0 Then
-            img = New Bitmap(AppPath() & "\Menu.gif")
-            img_press = New Bitmap(AppPath() & "\Menu_Pressed.gif")
+            img = New Bitmap(AppPath() & "/Menu.gif")
+            img_press = New Bitmap(AppPath() & "/Menu_Pressed.gif")
         ElseIf Curr_Skin = 1 Then
-            img = New Bitmap(AppPath() & "\Menu1.gif")
-            img_press = New Bitmap(AppPath() & "\Menu_Pressed1.gif")
+            img = New Bitmap(AppPath() & "/Menu1.gif")
+            img_press = New Bitmap(AppPath() & "/Menu_Pressed1.gif")
         End If
 
         int_height = 50
