@@ -624,6 +624,9 @@ Public Class Webmoney
     ''' </summary>
     Private Sub lstcurrency_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstcurrency.SelectedIndexChanged
         INICURR()
+        ' No item stays selected while a name is replaced, so selecting one below always raises
+        ' ComboBox4's SelectedIndexChanged and the rate boxes follow the new currency.
+        ComboBox4.SelectedIndex = -1
         If btninx = 1 Then
             btnbase.Text = CURRARR(lstcurrency.SelectedIndex)
             ' Insert then RemoveAt the next index replaces one name and keeps the column order.

@@ -152,6 +152,8 @@ Public Class CurrencyTests
                        Dim w As Webmoney = Mode(Of Webmoney)("Menu_6")
                        Assert.Equal({"USD", "EUR", "JPY"}, {w.btnbase.Text, w.btncurr1.Text, w.btncurr2.Text})
                        Pick(w, w.btnbase, "Euro")
+                       ' The rate boxes follow the new base: yen per euro.
+                       Assert.Equal({"EUR", "169.87"}, {w.ComboBox4.Text, CStr(Math.Round(CDbl(w.txtcurr2.Text), 3))})
                        Pick(w, w.btncurr1, "US Dollar")
                        Pick(w, w.btncurr2, "Pound Sterling")
                        Assert.Equal({"EUR", "USD", "GBP"}, {w.btnbase.Text, w.btncurr1.Text, w.btncurr2.Text})
