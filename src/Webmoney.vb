@@ -165,11 +165,12 @@ Public Class Webmoney
             End Try
 
             ' The factors are read back from the table so that later conversions use the new
-            ' rates.
+            ' rates, and selecting item 0 afresh shows them in the rate boxes.
             lbldate.Text = updt_time
             Factor(0) = Get_Factor(btnbase.Text)
             Factor(1) = Get_Factor(btncurr1.Text)
             Factor(2) = Get_Factor(btncurr2.Text)
+            ComboBox4.SelectedIndex = -1
             ComboBox4.SelectedItem = ComboBox4.Items.Item(0)
 
             MsgBox("Currency updated")

@@ -182,6 +182,7 @@ Public Class CurrencyTests
                            Assert.Equal("Currency updated", Messages.Last())
                            ' The label shows the time served; rates are kept to three places.
                            Assert.Equal(Date.Today.AddHours(16), CDate(w.lbldate.Text))
+                           Assert.Equal({"0.923", "125"}, {w.txtcurr1.Text, w.txtcurr2.Text})
                            TypeIn(w, w.TextBox1, "10")
                            Assert.Equal({"9.23", "1250"}, {w.TextBox2.Text, w.TextBox3.Text})
                            w.Close()
