@@ -7,6 +7,7 @@ Public Class PictureButton
 
     Private _pressedImage As Image
     Private pressed As Boolean
+    Private clicked As Boolean
 
     ' A tap on a key leaves the focus in the box being typed into; the keypads check Focused.
     Public Sub New()
@@ -25,14 +26,23 @@ Public Class PictureButton
 
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
         pressed = True
+        clicked = False
         Invalidate()
         MyBase.OnMouseDown(e)
     End Sub
 
+    ' Every tap is a Click, so a key tapped twice quickly types twice (the second tap of a double
+    ' click raises no Click of its own).
     Protected Overrides Sub OnMouseUp(ByVal e As MouseEventArgs)
         pressed = False
         Invalidate()
         MyBase.OnMouseUp(e)
+        If Not clicked And e.Button = MouseButtons.Left And ClientRectangle.Contains(e.Location) Then OnClick(EventArgs.Empty)
+    End Sub
+
+    Protected Overrides Sub OnClick(ByVal e As EventArgs)
+        clicked = True
+        MyBase.OnClick(e)
     End Sub
 
     Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)

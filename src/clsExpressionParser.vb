@@ -47,6 +47,8 @@ Public Class clsExpressionParser
             Select Case Peek()
                 Case "+"
                     pos = pos + 1
+                    ' An empty last term adds nothing: the currency totals add up "a+b+" when a row is empty.
+                    If Peek() = "" Then Return r
                     r = r + ParseProduct()
                 Case "-"
                     pos = pos + 1

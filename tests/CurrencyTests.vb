@@ -169,6 +169,8 @@ Public Class CurrencyTests
                        Tap(Key(w, "btn_2"))
                        Tap(Key(w, "btn_2"))
                        Assert.Equal({"", "", ""}, {w.TextBox9.Text, w.TextBox8.Text, w.TextBox7.Text})
+                       ' The totals then add up the two rows left.
+                       Assert.Equal("146.3", w.TextBox12.Text)
                    End Sub)
     End Sub
 
