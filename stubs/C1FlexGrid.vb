@@ -404,12 +404,15 @@ Namespace C1.Win.C1FlexGrid
         End Property
     End Class
 
-    Public Class ColumnCollection
+    ''' <summary>The grid's columns or rows: a count that can be set, and each by index.</summary>
+    Public Class LineCollection(Of T)
         Private ReadOnly _grid As C1FlexGrid
-        Private ReadOnly _items As New List(Of Column)
+        Private ReadOnly _make As Func(Of C1FlexGrid, T)
+        Private ReadOnly _items As New List(Of T)
 
-        Friend Sub New(ByVal grid As C1FlexGrid)
+        Friend Sub New(ByVal grid As C1FlexGrid, ByVal make As Func(Of C1FlexGrid, T))
             _grid = grid
+            _make = make
         End Sub
 
         Public Property Count() As Integer
@@ -421,58 +424,36 @@ Namespace C1.Win.C1FlexGrid
                     _items.RemoveAt(_items.Count - 1)
                 Loop
                 Do While _items.Count < value
-                    _items.Add(New Column(_grid))
+                    _items.Add(_make(_grid))
                 Loop
                 _grid.LayoutChanged()
             End Set
         End Property
 
-        Default Public ReadOnly Property Item(ByVal index As Integer) As Column
+        Default Public ReadOnly Property Item(ByVal index As Integer) As T
             Get
                 Return _items(index)
             End Get
         End Property
 
-        ' Binding makes new columns with default widths.
+        ' Binding makes new columns and rows with default sizes.
         Friend Sub Reset(ByVal count As Integer)
             _items.Clear()
             Me.Count = count
         End Sub
     End Class
 
-    Public Class RowCollection
-        Private ReadOnly _grid As C1FlexGrid
-        Private ReadOnly _items As New List(Of Row)
-
+    Public Class ColumnCollection
+        Inherits LineCollection(Of Column)
         Friend Sub New(ByVal grid As C1FlexGrid)
-            _grid = grid
+            MyBase.New(grid, Function(g) New Column(g))
         End Sub
+    End Class
 
-        Public Property Count() As Integer
-            Get
-                Return _items.Count
-            End Get
-            Set(ByVal value As Integer)
-                Do While _items.Count > Math.Max(0, value)
-                    _items.RemoveAt(_items.Count - 1)
-                Loop
-                Do While _items.Count < value
-                    _items.Add(New Row(_grid))
-                Loop
-                _grid.LayoutChanged()
-            End Set
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As Row
-            Get
-                Return _items(index)
-            End Get
-        End Property
-
-        ' Binding makes new rows with default heights.
-        Friend Sub Reset(ByVal count As Integer)
-            _items.Clear()
-            Me.Count = count
+    Public Class RowCollection
+        Inherits LineCollection(Of Row)
+        Friend Sub New(ByVal grid As C1FlexGrid)
+            MyBase.New(grid, Function(g) New Row(g))
         End Sub
     End Class
 
