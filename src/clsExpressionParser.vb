@@ -41,15 +41,15 @@ Public Class clsExpressionParser
         If pos < s.Length Then Return s.Chars(pos) Else Return ""
     End Function
 
+    ' An empty term adds nothing: the currency totals "a+b+c" add up whichever rows are empty.
     Private Function ParseSum() As Double
-        Dim r As Double = ParseProduct()
+        Dim r As Double
+        If Peek() <> "+" Then r = ParseProduct()
         Do
             Select Case Peek()
                 Case "+"
                     pos = pos + 1
-                    ' An empty last term adds nothing: the currency totals add up "a+b+" when a row is empty.
-                    If Peek() = "" Then Return r
-                    r = r + ParseProduct()
+                    If Peek() <> "" And Peek() <> "+" Then r = r + ParseProduct()
                 Case "-"
                     pos = pos + 1
                     r = r - ParseProduct()

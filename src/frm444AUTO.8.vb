@@ -276,5 +276,14 @@ last:
             c3 = Nothing
         End If
     End Sub
+    ''' <summary>
+    ''' A value typed anew into a field replaces the one taken through the unit list for it.
+    ''' </summary>
+    Private Sub txtValues_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValues1.TextChanged, txtValues2.TextChanged, txtValues3.TextChanged, txtValues4.TextChanged
+        If sender Is txtValues1 Then cnv1 = Nothing
+        If sender Is txtValues2 Then cnv2 = Nothing
+        If sender Is txtValues3 Then cnv3 = Nothing
+        If sender Is txtValues4 Then cnv4 = Nothing
+    End Sub
 
 End Class

@@ -314,12 +314,12 @@ Public Class frmMain
             Dim da As New AdoceDataAdapter("Select * From tbGroup where GrpDF='0'order by GrpName asc", con1)
             Dim ds As New DataSet("tbl_Category")
             da.Fill(ds, "tbl_Category")
-            ' DataSource is set before ValueMember. While binding, SelectedIndexChanged can fire
-            ' with SelectedValue still the whole DataRowView, whose type name would then be stored
-            ' as the group ID. frmMain_Load checks for that text.
-            ListBox1.DataSource = ds.Tables("tbl_Category")
+            ' DisplayMember and ValueMember are set before DataSource, so SelectedIndexChanged
+            ' stores the first group's name and ID while binding, not the DataRowView's type name.
+            ' frmMain_Load still checks for that text.
             ListBox1.DisplayMember = "GrpName"
             ListBox1.ValueMember = "GID".ToString()
+            ListBox1.DataSource = ds.Tables("tbl_Category")
             listbl = True
         Else
             Panelgp.Visible = True
@@ -453,8 +453,11 @@ Public Class frmMain
         End Try
         ' The record is found from the text copied into lblDisplay, not from the list index.
         as2 = Trim(lblDisplay.Text)
-        ' With no item selected, value stays empty and fun_mainlaunch says so.
-        If lstMain.SelectedItem Is Nothing Then Exit Sub
+        ' With no item selected, value is cleared and fun_mainlaunch says so.
+        If lstMain.SelectedItem Is Nothing Then
+            value = Nothing
+            Exit Sub
+        End If
 
         ' For constants groups the title is looked up in tbConstMenu first, then in tbMain. The
         ' lookup is by title, so if two rows share a title the first row returned decides the ID.

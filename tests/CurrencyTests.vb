@@ -160,6 +160,8 @@ Public Class CurrencyTests
                        ' Stored rates per US dollar: EUR 0.926, GBP 0.787.
                        TypeIn(w, w.TextBox1, "100")
                        Assert.Equal({"107.991", "84.989"}, {w.TextBox2.Text, w.TextBox3.Text})
+                       ' With the other rows empty the totals are the first row's.
+                       Assert.Equal({"100", "107.991", "84.989"}, {w.TextBox12.Text, w.TextBox11.Text, w.TextBox10.Text})
                        TypeIn(w, w.TextBox5, "50")
                        Assert.Equal({"46.3", "39.35"}, {w.TextBox6.Text, w.TextBox4.Text})
                        TypeIn(w, w.TextBox7, "10")

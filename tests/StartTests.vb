@@ -39,20 +39,39 @@ Public Class StartTests
         RunProgram(Sub()
                        Dim main As frmMain = Screen(Of frmMain)()
                        Assert.Equal("<-- Tap here to Select a Group", main.Label2.Text)
-                       value = Nothing
-                       Tap(main.mainlaunch)
-                       Assert.Equal("No Items Selected", Messages.Last())
                        Launch("Electrical", "Voltage Divider")
                        Assert.Equal("Voltage Divider", Screen(Of frm444ELECT)().lblTitle.Text)
-                       Assert.Contains("High Pass Passive Filter", main.lstMain.Items.Cast(Of Object).Select(Function(o) o.ToString()))
                        main.lstMain.SelectedIndex = main.lstMain.FindStringExact("Transformer Values (Single Phase)")
                        Tap(main.mainlaunch)
                        Assert.Equal("Transformer Values(Single Phase)", Screen(Of frm444ELECT)().lblTitle.Text)
+                       ' Another group picked and no item: nothing opens, not the last screen again.
+                       Dim open As Integer = OpenForms().Length
+                       Tap(main.EngCalclogo)
+                       main.ListBox1.SelectedIndex = main.ListBox1.FindStringExact("Mechanical")
+                       Pump()
+                       Tap(main.mainlaunch)
+                       Assert.Equal("No Items Selected", Messages.Last())
+                       Assert.Equal(open, OpenForms().Length)
                    End Sub)
         RunProgram(Sub()
                        Dim main As frmMain = Screen(Of frmMain)()
-                       Assert.Equal("Electrical", main.Label2.Text)
-                       Assert.Contains("Voltage Divider", main.lstMain.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+                       Assert.Equal("Mechanical", main.Label2.Text)
+                       Assert.Contains("Tubing Wall Thickness(Barlow's)", main.lstMain.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GroupListHeadsWithTheFirstGroupAndAStartWithoutAPickKeepsIt()
+        Fresh()
+        RunProgram(Sub()
+                       Dim main As frmMain = Screen(Of frmMain)()
+                       Tap(main.EngCalclogo)
+                       Assert.Equal("Automotive", main.Label2.Text)
+                   End Sub)
+        RunProgram(Sub()
+                       Dim main As frmMain = Screen(Of frmMain)()
+                       Assert.Equal("Automotive", main.Label2.Text)
+                       Assert.Contains("Speedometer", main.lstMain.Items.Cast(Of Object).Select(Function(o) o.ToString()))
                    End Sub)
     End Sub
 

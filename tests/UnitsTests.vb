@@ -112,6 +112,26 @@ Public Class UnitsTests
     End Sub
 
     <Fact>
+    Public Sub OhmsLawTypedValueReplacesTheUnitChange()
+        RunProgram(Sub()
+                       Launch("Electrical", "Ohm's Law Factors With Power")
+                       Dim f = Screen(Of frm444AUTO)()
+                       KeyIn(f, "txtValues2", "500")
+                       Tap(f.but_uconv)
+                       f.lstbox.SelectedIndex = f.lstbox.FindStringExact("mA")
+                       Tap(f.unitok)
+                       Assert.Equal("500 mA=0.5 A", Messages.Last)
+                       f.txtValues1.Text = "12"
+                       Tap(f.MenuItem1)
+                       Assert.Equal({"24", "6"}, {f.txtValues3.Text, f.txtValues4.Text})
+                       ' The current box emptied: 10 V over 40 ohm is 0.25 A, not the 0.5 A converted before.
+                       f.txtValues2.Text = "" : f.txtValues1.Text = "10" : f.txtValues3.Text = "40" : f.txtValues4.Text = ""
+                       Tap(f.MenuItem1)
+                       Assert.Equal({"0.25", "2.5"}, {f.txtValues2.Text, f.txtValues4.Text})
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SpeedometerAndRingAndPinion()
         RunProgram(Sub()
                        Launch("Automotive", "Speedometer")
