@@ -1,7 +1,3 @@
-Imports System.Globalization
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>
 ''' The formula screen for the database's formula items. frmMain opens the item's row of tbMain in
 ''' rec1 (ID = value), loads its units into arrUnitIDorig/arrUnitNameorig (the units the formulas
@@ -407,7 +403,7 @@ Public Class frmFormulaDisp1
                     If arrSymbol(k) = name Then Exit For
                 Next
                 If k < known Then
-                    sb.Append("(" & CDbl(arrtxtValues(k)).ToString("R", CultureInfo.InvariantCulture) & ")")
+                    sb.Append("(" & CDbl(arrtxtValues(k)).ToString("R", System.Globalization.CultureInfo.InvariantCulture) & ")")
                 Else
                     sb.Append(name)
                 End If
@@ -454,7 +450,7 @@ Public Class frmFormulaDisp1
     ''' </summary>
     Function Ans_Format_function(ByVal str As String) As String
         Dim dblAns As Double = CDbl(str)
-        Dim NumForm As NumberFormatInfo = New CultureInfo("en-US", False).NumberFormat
+        Dim NumForm As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-US", False).NumberFormat
         NumForm.NumberDecimalDigits = DecPoint
         NumForm.NumberGroupSeparator = ""
         If Ans_prefer = 2 Then
@@ -500,7 +496,7 @@ Public Class frmFormulaDisp1
     Private Sub Buttonsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonsave.Click
         Dim filename As String = TextBox3.Text
         ' True appends, so saves under one name stack one report after another.
-        Dim sw As New StreamWriter("\My Documents\" & filename & ".txt", True)
+        Dim sw As New System.IO.StreamWriter("\My Documents\" & filename & ".txt", True)
         Dim i As Integer
         For i = 0 To tempx
             sw.WriteLine(MAILARR(i))
@@ -592,7 +588,7 @@ Public Class frmFormulaDisp1
             Exit Sub
         End If
         strprop = Nothing
-        Dim rd As New StreamReader([Assembly].GetExecutingAssembly().GetManifestResourceStream("EngCalc.tbUnits.txt"))
+        Dim rd As New System.IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("EngCalc.tbUnits.txt"))
         line = rd.ReadLine
         Do While line <> ""
             cols = line.Split(",")
@@ -602,7 +598,7 @@ Public Class frmFormulaDisp1
         rd.Close()
         sidval = SID(strprop)
         lstbox.Items.Clear()
-        rd = New StreamReader([Assembly].GetExecutingAssembly().GetManifestResourceStream("EngCalc.tbUnits.txt"))
+        rd = New System.IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("EngCalc.tbUnits.txt"))
         line = rd.ReadLine
         Do While line <> ""
             cols = line.Split(",")
@@ -627,7 +623,7 @@ Public Class frmFormulaDisp1
         End If
         FromIndex = lstbox.Text
         a = Nothing
-        Dim rd As New StreamReader([Assembly].GetExecutingAssembly().GetManifestResourceStream("EngCalc.tbUnits.txt"))
+        Dim rd As New System.IO.StreamReader(System.Reflection.Assembly.GetExecutingAssembly().GetManifestResourceStream("EngCalc.tbUnits.txt"))
         line = rd.ReadLine
         Do While line <> ""
             cols = line.Split(",")

@@ -1,14 +1,12 @@
 ' Stand-in for the device's ADOCE database library (InTheHand.AdoceNet and InTheHand.Data.Adoce):
 ' a small replacement with only the members the program calls, running real queries on the WinCK
 ' file through SQLite (Mono.Data.Sqlite). AddNew/Update write into the file.
-Imports Mono.Data.Sqlite
 
 Namespace InTheHand.AdoceNet
 
     Public Enum LockType
         adLockReadOnly = 1
         adLockOptimistic = 3
-        [ReadOnly] = 1
         Optimistic = 3
     End Enum
 
@@ -27,10 +25,6 @@ Namespace InTheHand.AdoceNet
             If Not IO.File.Exists(file) Then Throw New IO.FileNotFoundException("Database not found", file)
             Db = New SqliteConnection("Data Source=" & file)
             Db.Open()
-        End Sub
-
-        Public Sub Close()
-            If Not Db Is Nothing Then Db.Close()
         End Sub
 
         Public ReadOnly Property State() As ConnectionState
@@ -69,12 +63,6 @@ Namespace InTheHand.AdoceNet
         End Property
         Default Public ReadOnly Property Item(ByVal index As Object) As Field
             Get
-                If TypeOf index Is String Then
-                    For Each f As Field In List
-                        If String.Compare(f.Name, CStr(index), True) = 0 Then Return f
-                    Next
-                    Throw New IndexOutOfRangeException(CStr(index))
-                End If
                 Return List(CInt(index))
             End Get
         End Property

@@ -1,6 +1,4 @@
 ' Stand-in for the ComponentOne FlexGrid (C1.Win.C1FlexGrid.C1FlexGrid) used by MxCalc's statistics data grid, with only the members the program calls.
-Imports System.Collections.Generic
-Imports System.Reflection
 
 Namespace C1.Win.C1FlexGrid
 
@@ -330,34 +328,6 @@ Namespace C1.Win.C1FlexGrid
                 End If
                 y += h
             Next
-        End Sub
-
-        Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
-            Select Case keyData And Keys.KeyCode
-                Case Keys.Up, Keys.Down, Keys.Left, Keys.Right
-                    Return True
-            End Select
-            Return MyBase.IsInputKey(keyData)
-        End Function
-
-        ' KeyDown goes to the program's handler first; arrows it leaves unhandled move the cursor
-        ' among the scrollable cells.
-        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
-            MyBase.OnKeyDown(e)
-            If e.Handled Then Return
-            Dim r As Integer = _row
-            Dim c As Integer = _col
-            Select Case e.KeyCode
-                Case Keys.Up : r -= 1
-                Case Keys.Down : r += 1
-                Case Keys.Left : c -= 1
-                Case Keys.Right : c += 1
-                Case Else : Return
-            End Select
-            If _rows.Count > 1 Then r = Math.Max(1, Math.Min(r, _rows.Count - 1))
-            If _cols.Count > 1 Then c = Math.Max(1, Math.Min(c, _cols.Count - 1))
-            [Select](r, c)
-            e.Handled = True
         End Sub
     End Class
 

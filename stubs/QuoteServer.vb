@@ -9,8 +9,6 @@
 ' "code,rate per US dollar,date,time" (e.g. EUR,0.9312,6/14/2024,4:00pm); a pair AAABBB is
 ' rate(BBB) / rate(AAA), with the date and time of BBB's line.
 ' Start: mono Stubs.exe [port] [data file]  (defaults: 8642 and quotes.txt beside the program).
-Imports System.Globalization
-Imports System.Net
 
 Public Module QuoteServer
     Private listener As HttpListener

@@ -1,6 +1,3 @@
-Imports System.Collections
-Imports System.Linq
-
 ''' <summary>Constants groups: FrmConstperiodic (selections 2, 3, 4) and FrmMultiValues ("p" and "v").</summary>
 Public Class ConstantsTests
 

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Diagnostics
 
 ''' <summary>
 ''' Drives the program as a user would: starts it through Module2.Main, runs the test's steps once

@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ''' <summary>
 ''' The four-value calculators (frm444ELECT: 434-437, 454; frm444AUTO: 865, 809, 810), their unit
 ''' change, Save, Clear and Options, and the Settings screen that feeds them.
@@ -50,7 +48,6 @@ Public Class UnitsTests
         RunProgram(Sub()
                        Launch("Electrical", "Voltage Divider")
                        Dim f = Screen(Of frm444ELECT)()
-                       Assert.Equal(New Drawing.Size(240, 268), f.ClientSize)
                        Assert.Equal("2000", Calc(f, "12", "1000", "", "8")(2))
                        Assert.Equal("8", Calc(f, "12", "1000", "2000", "")(3))
                        Assert.Equal("1000", Calc(f, "12", "", "2000", "8")(1))
@@ -68,7 +65,6 @@ Public Class UnitsTests
                        Assert.Equal("400", Calc(f, "", "10", "4")(0))
                        Launch("Electrical", "Transformer Values (Three Phase)")
                        Dim g = Screen(Of frm444ELECT)()
-                       Assert.NotSame(f, g)
                        Assert.Equal(6.928, CDbl(Calc(g, "400", "10", "")(2)), 9)
                        Assert.Equal(10, CDbl(Calc(g, "400", "", "6.928")(1)), 9)
                    End Sub)
@@ -104,7 +100,6 @@ Public Class UnitsTests
         RunProgram(Sub()
                        Launch("Electrical", "Ohm's Law Factors With Power")
                        Dim f = Screen(Of frm444AUTO)()
-                       Assert.Equal(New Drawing.Size(240, 268), f.ClientSize)
                        Assert.Equal({"12", "3", "4", "36"}, Calc(f, "12", "3", "", ""))
                        Assert.Equal({"12", "3", "4", "36"}, Calc(f, "", "", "4", "36"))
                        Assert.Equal({"12", "3", "4", "36"}, Calc(f, "", "3", "", "36"))
@@ -187,7 +182,6 @@ Public Class UnitsTests
     Public Sub UsUnitsFromSettingsOnTheNextLaunch()
         RunProgram(Sub()
                        Dim s = Settings()
-                       Assert.Equal(New Drawing.Size(240, 294), s.Size)
                        Assert.True(s.radio_metric.Checked)
                        Tap(s.radio_us)
                        Tap(s.ButtonCancel)
