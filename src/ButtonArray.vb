@@ -4,6 +4,7 @@ Public Class ButtonArray
     Private selectedIndexText As String
     Private aButton As New System.Windows.Forms.ComboBox
     Public Function AddNewButton() As System.Windows.Forms.ComboBox
+        Me.aButton = New System.Windows.Forms.ComboBox
         Me.List.Add(Me.aButton)
 
         AddHandler aButton.SelectedIndexChanged, AddressOf Me.ClickHandler
