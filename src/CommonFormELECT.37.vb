@@ -162,6 +162,7 @@ Partial Public Class CommonFormELECT
         Me.Panelscroll2.Controls.Add(Me.Panel1)
         Me.Panelscroll2.Controls.Add(Me.but_clear1)
         Me.Panelscroll2.Controls.Add(Me.but_calc1)
+        Me.Panelscroll2.Controls.Add(Me.but_save1)
         Me.Panelscroll2.Controls.Add(Me.txtValuesN2)
         Me.Panelscroll2.Controls.Add(Me.txtValuesN1)
         Me.Panelscroll2.Controls.Add(Me.txtValuesN0)
