@@ -344,9 +344,13 @@ Partial Public Class CommonFormELECT
             Exit Sub
         End If
 
-        ' An input of 0 passes both checks, and the divisions below then give infinity rather than
-        ' an error.
+        ' An input of 0 is refused here, since the divisions below would give infinity rather than
+        ' a result.
         b = CDbl(txtValues0.Text)
+        If b = 0 Then
+            MsgBox("Invalid input", MsgBoxStyle.Critical, "EngCalc- Demo Works")
+            Exit Sub
+        End If
         ' This is the full-reel figure. The same figure is kept in txtValOP0 and txtValOP1 by
         ' every button, and only txtValOP3 to txtValOP5 change with the fraction. For an input of
         ' 12: 984 / 12 * 12 / 39.36 = 25.
@@ -405,6 +409,10 @@ Partial Public Class CommonFormELECT
             Exit Sub
         End If
         b = CDbl(txtValues0.Text)
+        If b = 0 Then
+            MsgBox("Invalid input", MsgBoxStyle.Critical, "EngCalc- Demo Works")
+            Exit Sub
+        End If
         bolw = (984 / b) * 12
 
         If txtValues0.Text = Nothing Then
@@ -457,6 +465,10 @@ Partial Public Class CommonFormELECT
             Exit Sub
         End If
         b = CDbl(txtValues0.Text)
+        If b = 0 Then
+            MsgBox("Invalid input", MsgBoxStyle.Critical, "EngCalc- Demo Works")
+            Exit Sub
+        End If
         bolw = (984 / b) * 12
 
         If txtValues0.Text = Nothing Then
@@ -506,6 +518,10 @@ Partial Public Class CommonFormELECT
             Exit Sub
         End If
         b = CDbl(txtValues0.Text)
+        If b = 0 Then
+            MsgBox("Invalid input", MsgBoxStyle.Critical, "EngCalc- Demo Works")
+            Exit Sub
+        End If
         bolw = (984 / b) * 12
         If txtValues0.Text = Nothing Then
             MsgBox("Please enter a value first", MsgBoxStyle.Critical, "EngCalc- Demo Works")
@@ -552,6 +568,10 @@ Partial Public Class CommonFormELECT
             Exit Sub
         End If
         b = CDbl(txtValues0.Text)
+        If b = 0 Then
+            MsgBox("Invalid input", MsgBoxStyle.Critical, "EngCalc- Demo Works")
+            Exit Sub
+        End If
         bolw = (984 / b) * 12
 
         If txtValues0.Text = Nothing Then
