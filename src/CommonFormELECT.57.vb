@@ -182,7 +182,7 @@ Partial Public Class CommonFormELECT
                 End If
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
             End Try
         End If
         ' Return to the tab the user came from, since the conversion may have changed the
