@@ -422,7 +422,8 @@ Partial Public Class CommonFormELECT
         but_c.Bounds = New Rectangle(243, 93, 45, 33)
 
         ' A new butlan_ok is created and added to Pnlkeybrdnew on each call. Any button made by an
-        ' earlier call stays in the panel's Controls.
+        ' earlier call is disposed first, which takes it out of the panel's Controls.
+        If butlan_ok IsNot Nothing Then butlan_ok.Dispose()
         butlan_ok = New PictureButton()
         butlan_ok.Parent = Pnlkeybrdnew
         ' Same position and size as but_ok in landscape_Panelnokey, spanning all three rows.
@@ -480,8 +481,9 @@ Partial Public Class CommonFormELECT
         but_c.Bounds = New Rectangle(194, 122, 45, 33)
 
 
-        ' A new butpot_ok is created and added to Pnlkeybrdnew on each call. Earlier instances
-        ' remain in the panel.
+        ' A new butpot_ok is created and added to Pnlkeybrdnew on each call. An earlier instance
+        ' is disposed first, which takes it out of the panel.
+        If butpot_ok IsNot Nothing Then butpot_ok.Dispose()
         butpot_ok = New PictureButton()
         butpot_ok.Parent = Pnlkeybrdnew
         ' Width 92 covers the last two columns, from x = 146 to 238, on the bottom row (y = 164 to
