@@ -400,6 +400,7 @@ Public Sub Controls_declaration()
             remember_visible.N_iputpanel.Checked = False
             iputpanel_y_n = 1
         End If
+        remember_visible.Dispose()
     End Sub
     Private Sub Commonfrm_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Resize
         Try
