@@ -230,6 +230,7 @@ Partial Public Class CommonfrmAUTO
             .Controls.Add(Panel1)
             .Controls.Add(but_clear1)
             .Controls.Add(but_calc1)
+            .Controls.Add(but_save1)
             .Controls.Add(txtValuesN2)
             .Controls.Add(txtValuesN1)
             .Controls.Add(txtValuesN0)
@@ -253,6 +254,7 @@ Partial Public Class CommonfrmAUTO
         With Panel3
             ' y = 68 falls between the resistance row (40-62) and the series row (78), which
             ' separates the input from the two totals.
+            .BackColor = Color.Black
             .Location = New System.Drawing.Point(0, 68)
             .Size = New System.Drawing.Size(228, 2)
         End With
