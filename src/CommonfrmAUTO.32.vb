@@ -269,7 +269,13 @@ Partial Public Class CommonfrmAUTO
 
         ' The second argument True appends, so saving under an existing name adds a new report
         ' after the old content. The name is taken from the text box as typed.
-        Dim ofile As New IO.StreamWriter("\My Documents\" & vAnsFile & ".txt", True)
+        Dim ofile As IO.StreamWriter
+        Try
+            ofile = New IO.StreamWriter("\My Documents\" & vAnsFile & ".txt", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
+            Exit Sub
+        End Try
 
         ' This writes every slot through tempx, and that includes any that were never filled.
         For i = 0 To tempx
@@ -400,7 +406,13 @@ Partial Public Class CommonfrmAUTO
     Private Sub Buttonsave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Buttonsave.Click
         Dim vAnsFile = TextBox3.Text
 
-        Dim ofile As New IO.StreamWriter("\My Documents\" & vAnsFile & ".txt", True)
+        Dim ofile As IO.StreamWriter
+        Try
+            ofile = New IO.StreamWriter("\My Documents\" & vAnsFile & ".txt", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
+            Exit Sub
+        End Try
 
         For i = 0 To tempx
             ofile.WriteLine(MAILARR(i))
