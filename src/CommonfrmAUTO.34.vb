@@ -123,11 +123,11 @@ Partial Public Class CommonfrmAUTO
         Dim horizontal As Double
         Dim vertical As Double
 
-        ' The bearing difference is in degrees and 0.0174 turns it into radians. The result is
-        ' rounded to a whole number. With bearings 30 and 60 and a distance of 100, sin(0.522) is
-        ' about 0.4986, so horizontal is 50 and vertical is 87.
-        horizontal = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(fun_uval_converted(2)) * Math.Sin(0.0174 * System.Math.Abs(CDbl(fun_uval_converted(1)) - CDbl(fun_uval_converted(0)))))))
-        vertical = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(fun_uval_converted(2)) * Math.Cos(0.0174 * System.Math.Abs(CDbl(fun_uval_converted(1)) - CDbl(fun_uval_converted(0)))))))
+        ' The bearing difference is in degrees and Math.PI / 180 turns it into radians. The result is
+        ' rounded to a whole number. With bearings 30 and 60 and a distance of 100, sin(pi / 6) is
+        ' 0.5, so horizontal is 50 and vertical is 87.
+        horizontal = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(fun_uval_converted(2)) * Math.Sin(Math.PI / 180 * System.Math.Abs(CDbl(fun_uval_converted(1)) - CDbl(fun_uval_converted(0)))))))
+        vertical = System.Math.Round(System.Math.Round(System.Math.Abs(CDbl(fun_uval_converted(2)) * Math.Cos(Math.PI / 180 * System.Math.Abs(CDbl(fun_uval_converted(1)) - CDbl(fun_uval_converted(0)))))))
 
         ' The slots written here are the ones read back just below, so the indexes must stay
         ' paired. Slot 6 needs arrFieldValues to hold at least seven entries.
@@ -154,9 +154,8 @@ Partial Public Class CommonfrmAUTO
             txtValOP0.Text = "none"
         End If
 
-        ' When alpha is exactly 270 the result is gain. When it is exactly 90 no branch matches,
-        ' and the box keeps whatever text it had before.
-        If alpha > 90 And alpha <= 270 Then
+        ' When alpha is exactly 90 or 270 the result is gain.
+        If alpha >= 90 And alpha <= 270 Then
             txtValOP2.Text = "gain"
         ElseIf alpha < 90 Then
             txtValOP2.Text = "loss"
@@ -185,8 +184,7 @@ Partial Public Class CommonfrmAUTO
 
         Dim wireresistance As String
         ' Each selected index from 0 to 12 picks a fixed factor. With no selection the index is -1
-        ' and no branch matches, so wireresistance stays Nothing. It then converts to 0 and the
-        ' divisions below give infinity.
+        ' and the user is asked to select a value first.
         If CDbl(Vwire) = 0 Then
             wireresistance = 8
         ElseIf CDbl(Vwire) = 1 Then
@@ -213,6 +211,9 @@ Partial Public Class CommonfrmAUTO
             wireresistance = 87.1
         ElseIf CDbl(Vwire) = 12 Then
             wireresistance = 1
+        Else
+            MsgBox("Please select a value first", MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
+            Exit Sub
         End If
 
         If txtValues0.Text = vbNullString Or txtValues1.Text = vbNullString Then
