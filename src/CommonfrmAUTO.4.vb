@@ -159,7 +159,8 @@ Partial Public Class CommonfrmAUTO
         But_bcsp.Bounds = New Rectangle(195, 93, 45, 33)
         But_c.Bounds = New Rectangle(243, 93, 45, 33)
         ' But_ok is not moved here. A new butlan_ok is created on every call with the landscape OK
-        ' geometry and images. Any butlan_ok from an earlier call stays parented to the panel.
+        ' geometry and images. Any butlan_ok from an earlier call is disposed first.
+        If butlan_ok IsNot Nothing Then butlan_ok.Dispose()
         butlan_ok = New PictureButton
         butlan_ok.Parent = Pnlkeybrdnew
         butlan_ok.Bounds = New Rectangle(291, 29, 26, 97)
@@ -194,6 +195,7 @@ Partial Public Class CommonfrmAUTO
         But_c.Bounds = New Rectangle(194, 122, 45, 33)
         ' But_ok keeps whatever bounds it had. A fresh butpot_ok is created on each call using
         ' ImList3 images 0 (normal) and 1 (pressed).
+        If butpot_ok IsNot Nothing Then butpot_ok.Dispose()
         butpot_ok = New PictureButton
         butpot_ok.Parent = Pnlkeybrdnew
         ' The width of 92 spans the two right-hand columns: 146 + 92 = 238, one pixel short of
