@@ -1023,6 +1023,10 @@ Public Class FrmMultiValues
             ' Any error while reading is shown to the user. The grid keeps the DataSource it had
             ' before, and bool_Intialize is still set below.
             MsgBox(ex.Message)
+            Try
+                rec1.Close()
+            Catch
+            End Try
         End Try
         bool_Intialize = True
     End Sub
@@ -1076,17 +1080,17 @@ Public Class FrmMultiValues
     End Sub
     ''' <summary>
     ''' The panel offset is the bar value times 5 pixels for the 240x294 form and times 6 for the
-    ''' two 214-high sizes. For example, value 20 in portrait moves the panel up 100 pixels, which
+    ''' two 214-high sizes, 320x188 and 240x240. For example, value 20 in portrait moves the panel up 100 pixels, which
     ''' brings the row at y 132 to y 32, just under the title strip. At the top value of 82 the
-    ''' offset is 410, and the last row, at 580, shows at y 170. Any other form size, including
-    ''' 320x188 and 240x240, leaves the panel where it is.
+    ''' offset is 410, and the last row, at 580, shows at y 170. Any other form size leaves the
+    ''' panel where it is.
     ''' </summary>
     Private Sub VScrollBar1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VScrollBar1.ValueChanged
         If Me.Height = 294 And Me.Width = 240 Then
             Panelscroll1.Top = -1 * (VScrollBar1.Value * 5)
-        ElseIf (Me.Height = 214 And Me.Width = 320) Then
+        ElseIf (Me.Height = 214 And Me.Width = 320) Or (Me.Height = 188 And Me.Width = 320) Then
             Panelscroll1.Top = -1 * (VScrollBar1.Value * 6)
-        ElseIf (Me.Height = 214 And Me.Width = 240) Then
+        ElseIf (Me.Height = 214 And Me.Width = 240) Or (Me.Height = 240 And Me.Width = 240) Then
             Panelscroll1.Top = -1 * (VScrollBar1.Value * 6)
         End If
     End Sub
