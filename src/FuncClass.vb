@@ -145,7 +145,7 @@ Public Class FuncClass
     ''' </summary>
     Public Function Combination(ByVal n As Double, ByVal r As Double) As Double
         Try
-            If n < 1 Or r < 1 Or n < r Then
+            If n < 1 Or r < 0 Or n < r Then
                 _Error = True
                 Combination = 0 : Exit Function
             ElseIf n = r Then
@@ -191,7 +191,7 @@ Public Class FuncClass
             If val = 0 Or val = 1 Then
                 fact = 1 : Exit Function
             End If
-            Dim calc As Double = val * fact(val - 1)
+            Dim calc As Double = Math.Abs(val) * fact(Math.Abs(val) - 1)
             If bsign Then
                 fact = calc * (-1)
             Else : fact = calc
