@@ -153,7 +153,7 @@ Module Module2
         On Error Resume Next
         Dim Res As Object
 
-        If MUN < 0 Or MUN = 0 Then
+        If MUN < 0 Then
             MsgBox("Illegal  Negative Factorial", MsgBoxStyle.Critical, "EngCalc - CYVELOR Technologies")
             fact = MUN
         Else
