@@ -93,6 +93,7 @@ Partial Public Class MxCalcSE
     ''' line. The read order must match the write order.
     ''' </summary>
     Public Sub Load_Data()
+        Dim fp As StreamReader = Nothing
         Try
             ''''Check File Existance
             Dim objstrm As StreamWriter
@@ -103,7 +104,7 @@ Partial Public Class MxCalcSE
                 objstrm.Flush()
                 objstrm.Close()
             End If
-            Dim fp As StreamReader = New StreamReader(AppPath() & path)
+            fp = New StreamReader(AppPath() & path)
             Dim Value As String
             Value = fp.ReadLine()
             If Value = "" Then
@@ -151,6 +152,7 @@ Partial Public Class MxCalcSE
             ''''
             Curr_index = Curr_Skin
         Catch ex As Exception
+            If fp IsNot Nothing Then fp.Close()
             ex.Message.ToString()
         End Try
     End Sub
