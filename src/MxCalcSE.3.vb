@@ -398,6 +398,9 @@ Partial Public Class MxCalcSE
             x = x + 58
         Next
 
+        If bmp IsNot Nothing Then bmp.Dispose()
+        If bmp_Pressed IsNot Nothing Then bmp_Pressed.Dispose()
+
         bool_Menu = True
         ' The images are loaded here, but the panel stays hidden until Execute shows it.
         Panel_Menu.Visible = False
