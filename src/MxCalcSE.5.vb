@@ -412,6 +412,7 @@ Handler: ' Error-handling routine.
 Handler: ' Error-handling routine.
         Dim errMsg As String
         errMsg = Err.Message.ToString()
+        System.Windows.Forms.MessageBox.Show(errMsg)
 #End If
     End Sub
 
