@@ -646,7 +646,7 @@ Partial Public Class MxCalcSE
         End If
         Apply_Style()
 
-        TextBox1.Select(1, TextBox1.Text.Length)
+        TextBox1.Select(0, TextBox1.Text.Length)
 
     End Sub
     Public Sub Apply_Style()
