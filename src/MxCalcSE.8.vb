@@ -44,8 +44,8 @@ Partial Public Class MxCalcSE
         PanelInput.Visible = False
     End Sub
 
-    Private Sub C1FlexGrid1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles C1FlexGrid1.KeyDown
-        Select Case Asc(e.KeyValue)
+    Private Sub C1FlexGrid1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles C1FlexGrid1.KeyPress
+        Select Case Asc(e.KeyChar)
             Case 13
                 e.Handled = True
             Case 8
@@ -370,6 +370,9 @@ Partial Public Class MxCalcSE
         ElseIf Curr_Skin = 1 Then
             PnlStatistics.BackColor = Color.FromArgb(128, 128, 128)
         End If
+
+        If x IsNot Nothing Then x.Dispose()
+        If y IsNot Nothing Then y.Dispose()
 
     End Sub
     Private Sub Set_Location_Stats_Matrix_NumericPad()
