@@ -186,7 +186,7 @@ Partial Public Class MxCalcSE
                 Case "Pythagoras Constant"
                     cVal = "1.414213562"
                 Case "Eulers Constant"
-                    cVal = "2.7182818284"
+                    cVal = "0.5772156649"
                 Case "Golden Ratio"
                     cVal = "1.6180339887"
                 Case "Boltzman Constant"
@@ -275,7 +275,11 @@ Partial Public Class MxCalcSE
 
             End If
         Catch ae As Exception
-
+            Try
+                rec1.Close()
+            Catch
+            End Try
+            MessageBox.Show(ae.Message)
         End Try
 
     End Sub
@@ -566,6 +570,11 @@ Partial Public Class MxCalcSE
         og.FillRectangle(b2, 0, 0, 184, 15)
         og.DrawRectangle(p, 1, 1, 182, 12)
         og.DrawString(" " & txt_tip, f, b1, area)
+        b1.Dispose()
+        b2.Dispose()
+        p.Dispose()
+        f.Dispose()
+        og.Dispose()
         bmp1 = bm
     End Sub
 
