@@ -263,11 +263,11 @@ Partial Public Class frm444AUTO
     End Sub
 
     Private Sub but_e_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_e.Click
-        NumDisplay("2.71828182845904")
+        NumDisplay("2" & decimalSeparator & "71828182845904")
     End Sub
 
     Private Sub but_pi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_pi.Click
-        NumDisplay("3.141592654")
+        NumDisplay("3" & decimalSeparator & "141592654")
     End Sub
 
     Private Sub but_bcsp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_bcsp.Click
