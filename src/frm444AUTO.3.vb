@@ -24,13 +24,13 @@ Partial Public Class frm444AUTO
             ' This is reached only when exactly two fields hold numbers, since three and fewer
             ' than two are rejected above. A blank field is not read, so its Iput field keeps an
             ' earlier value until the branch below overwrites it.
-            If Trim(Me.txtValues1.Text) <> "" Then
+            If IsNumeric(Me.txtValues1.Text) Then
                 Iput1 = CDbl(Trim(Me.txtValues1.Text))
             End If
-            If Trim(Me.txtValues2.Text) <> "" Then
+            If IsNumeric(Me.txtValues2.Text) Then
                 Iput2 = CDbl(Trim(Me.txtValues2.Text))
             End If
-            If Trim(Me.txtValues3.Text) <> "" Then
+            If IsNumeric(Me.txtValues3.Text) Then
                 Iput3 = CDbl(Trim(Me.txtValues3.Text))
             End If
             ' Value1 divided by value2 gives value3, and each branch solves for the one field left
