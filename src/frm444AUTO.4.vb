@@ -550,6 +550,7 @@ Partial Public Class frm444AUTO
             iputpanel_y_n = 1
 
         End If
+        tempsf.Dispose()
 
     End Sub
 End Class
