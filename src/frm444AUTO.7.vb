@@ -215,7 +215,13 @@ Partial Public Class frm444AUTO
         fn = TextBox3.Text
         ' The second argument opens the file for appending, so saving twice under one name adds a
         ' second block instead of replacing the first.
-        Dim FWriter As New System.IO.StreamWriter("\My Documents\" & fn & ".txt", True)
+        Dim FWriter As System.IO.StreamWriter = Nothing
+        Try
+            FWriter = New System.IO.StreamWriter("\My Documents\" & fn & ".txt", True)
+        Catch
+            MsgBox("Invalid File Name", MsgBoxStyle.Critical, "EngCalc- Northwind Labs")
+            Exit Sub
+        End Try
         For i = 0 To tempx
             FWriter.WriteLine(MAILARR(i))
         Next
