@@ -35,8 +35,16 @@ Partial Public Class frm444AUTO
             MsgBox("You need atleast three inputs", 64, "EngCalc- Contoso Labs")
             Exit Sub
         Else
-            ' With only two inputs, no solve branch below matches, so the routine ends at the
-            ' final Exit Sub without a message.
+            ' Exactly two numeric inputs are rejected here before any solving.
+            Dim filled As Integer = 0
+            If IsNumeric(txtValues1.Text) Then filled += 1
+            If IsNumeric(txtValues2.Text) Then filled += 1
+            If IsNumeric(txtValues3.Text) Then filled += 1
+            If IsNumeric(txtValues4.Text) Then filled += 1
+            If filled = 2 Then
+                MsgBox("You need atleast three inputs", 64, "EngCalc- Contoso Labs")
+                Exit Sub
+            End If
             vv(0) = "" : vv(1) = "" : vv(2) = "" : vv(3) = ""
 
             ' uval_converted and output_converted must already hold at least four elements. They
@@ -63,7 +71,7 @@ Partial Public Class frm444AUTO
 
             ' A missing unit name on either side, or the same unit on both sides, passes the text
             ' through unchanged.
-            If vv(0) <> "" Then
+            If IsNumeric(vv(0)) Then
                 If arrUnitNamemetnus(0) = Nothing Then
                     uval_converted(0) = vv(0)
                 ElseIf arrUnitNameorig(0) = Nothing Then
@@ -78,14 +86,13 @@ Partial Public Class frm444AUTO
                     End If
 
                 Else
-                    ' Any non-empty text reaches CDbl here, so it must parse as a number, or the
-                    ' conversion raises an exception.
+                    ' Only text that parses as a number reaches CDbl here.
                     uval_converted(0) = DoConvert_mus_orig(CDbl(vv(0)), arrUnitNamemetnus(0), arrUnitNameorig(0), arrUnitIDmetnus(0), arrUnitIDorig(0))
                 End If
             End If
 
 
-            If vv(1) <> "" Then
+            If IsNumeric(vv(1)) Then
                 If arrUnitNamemetnus(1) = Nothing Then
                     uval_converted(1) = vv(1)
                 ElseIf arrUnitNameorig(1) = Nothing Then
@@ -102,7 +109,7 @@ Partial Public Class frm444AUTO
                 End If
             End If
 
-            If vv(2) <> "" Then
+            If IsNumeric(vv(2)) Then
                 If arrUnitNamemetnus(2) = Nothing Then
                     uval_converted(2) = vv(2)
                 ElseIf arrUnitNameorig(2) = Nothing Then
@@ -118,7 +125,7 @@ Partial Public Class frm444AUTO
                 End If
             End If
 
-            If vv(3) <> "" Then
+            If IsNumeric(vv(3)) Then
                 If arrUnitNamemetnus(3) = Nothing Then
                     uval_converted(3) = vv(3)
                 ElseIf arrUnitNameorig(3) = Nothing Then
