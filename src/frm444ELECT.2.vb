@@ -266,12 +266,12 @@ Partial Public Class frm444ELECT
     End Sub
 
     Private Sub but_e_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_e.Click
-        ' The constants are inserted with "." whatever decimalSeparator holds.
-        NumDisplay("2.71828182845904")
+        ' The constants are inserted with the decimal separator held in decimalSeparator.
+        NumDisplay("2" & decimalSeparator & "71828182845904")
     End Sub
 
     Private Sub but_pi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_pi.Click
-        NumDisplay("3.141592654")
+        NumDisplay("3" & decimalSeparator & "141592654")
     End Sub
 
     Private Sub but_bcsp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_bcsp.Click
@@ -444,6 +444,11 @@ Partial Public Class frm444ELECT
         If KeyAscii > 26 Then
             If InStr(Str, Chr(KeyAscii)) = 0 Then KeyAscii = 0
         End If
+    End Sub
+
+    Private Sub txtValues3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
+        Dim Str As String = "0123456789.-"
+        If AscW(e.KeyChar) > 26 AndAlso InStr(Str, e.KeyChar.ToString()) = 0 Then e.Handled = True
     End Sub
 
 #End Region
