@@ -103,7 +103,13 @@ Partial Public Class frm444ELECT
         Dim filename As Object = TextBox3.Text
         ' Passing True appends to an existing file of the same name, or creates the file if it is
         ' absent, so repeated saves stack one report after another.
-        Dim sw As New StreamWriter("\My Documents\" & filename & ".txt", True)
+        Dim sw As StreamWriter = Nothing
+        Try
+            sw = New StreamWriter("\My Documents\" & filename & ".txt", True)
+        Catch
+            MsgBox("File could not be saved. Please enter a valid file name.", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation, "EngCalc- CYVELOR Tech")
+            Exit Sub
+        End Try
         ' i is the class field, not a local, so this loop changes its value.
         For i = 0 To tempx
             sw.WriteLine(MAILARR(i))
