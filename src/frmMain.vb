@@ -270,7 +270,7 @@ Public Class frmMain
                 End Try
                 rec3 = New Recordset
                 ' Single quotes in the ID are doubled so they cannot end the SQL string literal.
-                rec3.Open("select * from tbMain where GID='" & Replace(cId, "'", "''") & "'order by Title asc", con)
+                rec3.Open("select * from tbMain where GID='" & Replace(cId, "'", "''") & "' and DF ='0'order by Title asc", con)
 
                 Do While Not rec3.EOF
                     ' Column 2 of tbMain and column 3 of tbConstMenu hold the title. select *
@@ -282,7 +282,7 @@ Public Class frmMain
 
             Else
                 rec4 = New Recordset
-                rec4.Open("select * from tbConstMenu  where Gid='" & Replace(cId, "'", "''") & "'order by title asc", con)
+                rec4.Open("select * from tbConstMenu  where Gid='" & Replace(cId, "'", "''") & "' and DF ='0'order by title asc", con)
                 Do While Not rec4.EOF
                     ' Constant items go into the list before formula items. mainvalue relies on
                     ' flap to try tbConstMenu first.
@@ -290,7 +290,7 @@ Public Class frmMain
                     rec4.MoveNext()
                 Loop
                 rec3 = New Recordset
-                rec3.Open("select * from tbMain where GID='" & Replace(cId, "'", "''") & "'order by Title asc ", con)
+                rec3.Open("select * from tbMain where GID='" & Replace(cId, "'", "''") & "' and DF ='0'order by Title asc ", con)
                 Do While Not rec3.EOF
                     lstMain.Items.Add(rec3.Fields.Item(2).Value)
                     rec3.MoveNext()
@@ -367,9 +367,7 @@ Public Class frmMain
 
             If flap <> 5 Then
                 rec1 = New Recordset
-                ' Only rows with DF '0' are listed. recset_statussave, used on load, applies no DF
-                ' filter, so a restored group can list more items than the same group picked by
-                ' hand.
+                ' Only rows with DF '0' are listed, as in recset_statussave, used on load.
                 rec1.Open("select * from tbMain where GID='" & Replace(cId, "'", "''") & "' and DF ='0'order by title asc", con)
                 Do While Not rec1.EOF
                     lstMain.Items.Add(rec1.Fields.Item(2).Value)
@@ -394,7 +392,8 @@ Public Class frmMain
                 rec1.Close()
                 rec2.Close()
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -1400,7 +1399,8 @@ Public Class frmMain
                 rec1.Close()
             End If
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1563,7 +1563,7 @@ Public Class frmMain
         End Try
     End Sub
     ''' <summary>
-    ''' Same as formdisdupdt, except rec1 is replaced without being closed first.
+    ''' Same as formdisdupdt.
     ''' </summary>
     Private Sub formdisd2()
         flap11 = 1
@@ -1577,7 +1577,10 @@ Public Class frmMain
 
             passwd_unit = "dbwinck"
 
-
+            Try
+                rec1.Close()
+            Catch ex As Exception
+            End Try
             rec1 = New Recordset
             rec1.Open("select * from tbMain where ID =  '" & Replace(value, "'", "''") & "'", con)
 
