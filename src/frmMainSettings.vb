@@ -67,6 +67,7 @@ Partial Public Class frmMainSettings
         End If
 
 
+        DecPoint = DecPoint_status
         If Ans_prefer_status = 3 Then
             radio_normal.Checked = True
             radio_sci.Checked = False
