@@ -143,10 +143,12 @@ Public Class frmOhmsLaw
     End Sub
     Private Sub txtValues1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues1.KeyPress
         bytCntrIndex1 = 1
+        KeyAscii = AscW(e.KeyChar)
         Dim DateYear As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If (InStr(DateYear, Chr(KeyAscii))) = 0 Then
+            If (InStr(DateYear, ChrW(KeyAscii))) = 0 Then
                 KeyAscii = 0
+                e.Handled = True
             End If
         End If
     End Sub
@@ -177,10 +179,12 @@ Public Class frmOhmsLaw
 
     Private Sub txtValues3_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues3.KeyPress
         bytCntrIndex1 = 3
+        KeyAscii = AscW(e.KeyChar)
         Dim DateYear As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If (InStr(DateYear, Chr(KeyAscii))) = 0 Then
+            If (InStr(DateYear, ChrW(KeyAscii))) = 0 Then
                 KeyAscii = 0
+                e.Handled = True
             End If
         End If
     End Sub
@@ -199,10 +203,12 @@ Public Class frmOhmsLaw
 
     Private Sub txtValues4_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtValues4.KeyPress
         bytCntrIndex1 = 4
+        KeyAscii = AscW(e.KeyChar)
         Dim DateYear As String = "0123456789.-"
         If KeyAscii > 26 Then
-            If (InStr(DateYear, Chr(KeyAscii))) = 0 Then
+            If (InStr(DateYear, ChrW(KeyAscii))) = 0 Then
                 KeyAscii = 0
+                e.Handled = True
             End If
         End If
     End Sub
@@ -320,19 +326,19 @@ Public Class frmOhmsLaw
 
         ' The parsed values go into form fields that keep their values between calls. Each branch
         ' below reads only the two fields just parsed from numeric boxes.
-        If Trim(txtValues1.Text) <> "" Then
+        If IsNumeric(txtValues1.Text) Then
             dblE = CDbl(Trim(txtValues1.Text))
         End If
 
-        If Trim(txtValues2.Text) <> "" Then
+        If IsNumeric(txtValues2.Text) Then
             I = CDbl(Trim(txtValues2.Text))
         End If
 
-        If Trim(txtValues3.Text) <> "" Then
+        If IsNumeric(txtValues3.Text) Then
             R = CDbl(Trim(txtValues3.Text))
         End If
 
-        If Trim(txtValues4.Text) <> "" Then
+        If IsNumeric(txtValues4.Text) Then
             W = CDbl(Trim(txtValues4.Text))
         End If
 
