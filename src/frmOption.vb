@@ -282,12 +282,11 @@ Public Class frmoption
 
         ElseIf rbutUnit.Checked Then
             passwd_unit = "dbwinck"
-            rec1 = New Recordset
-
-            If rec1.State = ObjectStateEnum.adStateClosed Then
+            If rec1 Is Nothing OrElse rec1.State = ObjectStateEnum.adStateClosed Then
             Else
                 rec1.Close()
             End If
+            rec1 = New Recordset
             Dim x1 As New ArrayList
             ' Unit names go through DecryptText before display, so these lists hold plain strings
             ' with no ID, and the single-item arrows find the row again by its name.
@@ -305,11 +304,11 @@ Public Class frmoption
             x1 = New ArrayList
             rec1.Close()
 
-            rec2 = New Recordset
-            If rec2.State = ObjectStateEnum.adStateClosed Then
+            If rec2 Is Nothing OrElse rec2.State = ObjectStateEnum.adStateClosed Then
             Else
                 rec2.Close()
             End If
+            rec2 = New Recordset
             rec2.Open("select * from tbUnits  where PropID='" + SqlQuote(SID(id)) + "' and DF='1'order by UName asc", con)
             While Not rec2.EOF
                 Dim enpw As String
@@ -317,7 +316,7 @@ Public Class frmoption
                 x1.Add(DecryptText(enpw, passwd_unit))
                 rec2.MoveNext()
             End While
-            Me.lst2.DataSource = x1
+            Me.lst2.DataSource = New ArrayList(x1)
             x1.Clear()
             rec2.Close()
 
@@ -366,6 +365,10 @@ Public Class frmoption
 
                 Dim id As String
                 id = lst1.SelectedValue.ToString()
+                If rec2 Is Nothing OrElse rec2.State = ObjectStateEnum.adStateClosed Then
+                Else
+                    rec2.Close()
+                End If
                 rec2 = New Recordset
                 rec2.Open("select * from tbMain where ID='" + SqlQuote(id) + "'", con, LockType.adLockOptimistic, CommandType.Text)
                 ' Column 49 of tbMain is taken as the DF flag by position; adding or moving a
@@ -410,8 +413,11 @@ Public Class frmoption
                 ' needs that call to return exactly the stored string; with no match, reading
                 ' Fields throws and the catch reports NoData.
                 rec4.Open("select * from tbUnits where UName='" + SqlQuote(EncryptText(unitText, str_passwd)) + "'", con, LockType.adLockOptimistic, CommandType.Text)
+                While Not rec4.EOF AndAlso rec4.Fields(3).Value <> SID(option_propid)
+                    rec4.MoveNext()
+                End While
                 ' Column 4 of tbUnits is written by position as the DF flag; when several rows
-                ' share the UName only the first row opened is changed.
+                ' share the UName, the row of the selected property is changed.
                 rec4.Fields(4).Value = "1"
                 rec4.Update()
                 rec4.Close()
@@ -626,6 +632,9 @@ Public Class frmoption
                 End If
                 rec4 = New Recordset
                 rec4.Open("select * from tbUnits where UName='" + SqlQuote(EncryptText(unitText, str_passwd)) + "'", con, LockType.adLockOptimistic, CommandType.Text)
+                While Not rec4.EOF AndAlso rec4.Fields(3).Value <> SID(option_propid)
+                    rec4.MoveNext()
+                End While
                 rec4.Fields(4).Value = "0"
                 rec4.Update()
                 rec4.Close()
