@@ -333,7 +333,12 @@ Partial Public Class CommonFormELECT
         tt = TextBox_3.Text
         ' True opens the file for appending, so saving under an existing name adds a new report
         ' after the old one.
-        s = New System.IO.StreamWriter("\My Documents\" & (tt) & ".txt", True)
+        Try
+            s = New System.IO.StreamWriter("\My Documents\" & (tt) & ".txt", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- Northwind Labs")
+            Exit Sub
+        End Try
         ' tempx and MAILARR must already be set by the code that filled the report; the loop
         ' writes every slot up to tempx, including unset ones. It also uses the class field i as
         ' its counter.

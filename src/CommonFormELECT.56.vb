@@ -93,7 +93,13 @@ Partial Public Class CommonFormELECT
         Dim tempx2 As Object = TextBox3.Text
         ' The file is opened in append mode. Saving twice under the same name adds a second report
         ' to the end of the file, with no overwrite.
-        Dim writer2 As New System.IO.StreamWriter("\My Documents\" & tempx2 & ".txt", True)
+        Dim writer2 As System.IO.StreamWriter
+        Try
+            writer2 = New System.IO.StreamWriter("\My Documents\" & tempx2 & ".txt", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- Sample Works")
+            Exit Sub
+        End Try
         ' The upper bound tempx must match the size given to MAILARR in but_save1_Click. This loop
         ' also reuses the class field i.
         For i = 0 To tempx

@@ -496,7 +496,13 @@ Public Class frmFormulaDisp1
     Private Sub Buttonsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonsave.Click
         Dim filename As String = TextBox3.Text
         ' True appends, so saves under one name stack one report after another.
-        Dim sw As New System.IO.StreamWriter("\My Documents\" & filename & ".txt", True)
+        Dim sw As System.IO.StreamWriter
+        Try
+            sw = New System.IO.StreamWriter("\My Documents\" & filename & ".txt", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
+            Exit Sub
+        End Try
         Dim i As Integer
         For i = 0 To tempx
             sw.WriteLine(MAILARR(i))
