@@ -107,6 +107,7 @@ Partial Public Class frm444AUTO
         Me.but_bcsp.Bounds = New Rectangle(184, 93, 45, 33)
         Me.but_c.Bounds = New Rectangle(230, 93, 45, 33)
         'OK
+        If Me.butlan_ok IsNot Nothing Then Me.butlan_ok.Dispose()
         Me.butlan_ok = New PictureButton
         ' The OK key is created anew here as butlan_ok rather than moved. Its height of 97 spans
         ' the three key rows from 29 down to 126 (93 + 33), in the column at 276 (230 + 46).
@@ -291,6 +292,7 @@ Partial Public Class frm444AUTO
         Me.but_c.Bounds = New Rectangle(194, 122, 45, 33)
 
         'OK
+        If Me.butpot_ok IsNot Nothing Then Me.butpot_ok.Dispose()
         Me.butpot_ok = New PictureButton
         Me.butpot_ok.Parent = Me.Pnlkeybrdnew
         ' The OK key is created anew as butpot_ok. Its width of 92 spans the two columns at 146

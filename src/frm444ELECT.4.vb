@@ -138,6 +138,7 @@ Partial Public Class frm444ELECT
         but_c.Bounds = New Rectangle(230, 93, 45, 33)
         ' Only the OK key is built here, and a new control is created and added to the panel on
         ' every call.
+        If butlan_ok IsNot Nothing Then butlan_ok.Dispose()
         butlan_ok = New EngCalc.PictureButton
         butlan_ok.Parent = Pnlkeybrdnew
         ' The tall OK key spans all three rows: 29 + 97 = 126, the bottom edge of the row at 93
@@ -328,6 +329,7 @@ Partial Public Class frm444ELECT
         but_c.Bounds = New Rectangle(194, 122, 45, 33)
         ' Only the OK key is built here, as a new control on every call, with ImList3 holding its
         ' normal image at 0 and pressed image at 1.
+        If butpot_ok IsNot Nothing Then butpot_ok.Dispose()
         butpot_ok = New EngCalc.PictureButton
         butpot_ok.Parent = Pnlkeybrdnew
         ' The width of 92 covers two columns, from 146 to 238, just inside the right edge of the
