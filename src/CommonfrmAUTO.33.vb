@@ -634,6 +634,7 @@ Partial Public Class CommonfrmAUTO
 
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
             End Try
         End If
 
