@@ -241,6 +241,7 @@ Partial Public Class CommonFormELECT
             frmsettings.N_iputpanel.Checked = False
             iputpanel_y_n = 1
         End If
+        frmsettings.Dispose()
     End Sub
 
     Private Sub CommonForm_Resize(ByVal sender As Object, _

@@ -73,6 +73,7 @@ Partial Public Class frm444ELECT
             frmMainSettingsobj.N_iputpanel.Checked = False
             iputpanel_y_n = 1
         End If
+        frmMainSettingsobj.Dispose()
     End Sub
 
     Private Sub frm444_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
