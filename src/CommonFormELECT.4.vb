@@ -28,11 +28,11 @@ Partial Public Class CommonFormELECT
     End Sub
 	
     Private Sub but_e_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_e.Click
-        Call NumDisplay("2.71828182845904")
+        Call NumDisplay("2" & decimalSeparator & "71828182845904")
     End Sub
 	
     Private Sub but_pi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_pi.Click
-        Call NumDisplay("3.141592654")
+        Call NumDisplay("3" & decimalSeparator & "141592654")
     End Sub
 	
     Private Sub but_bcsp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles but_bcsp.Click
