@@ -72,7 +72,7 @@ Partial Public Class frm444ELECT
                         End If
                     End If
                     '''LEAVE THE UNITS AS THEY ARE
-                    If output(0) <> "" Then
+                    If IsNumeric(output(0)) Then
                         ' The value passes through unchanged when either unit name is empty or
                         ' both names match.
                         If arrUnitNamemetnus(0) = vbNullString Then
@@ -96,7 +96,7 @@ Partial Public Class frm444ELECT
                         End If
                     End If
 
-                    If output(1) <> "" Then
+                    If IsNumeric(output(1)) Then
                         If arrUnitNamemetnus(1) = vbNullString Then
                             uval_converted(1) = output(1)
                         ElseIf arrUnitNameorig(1) = vbNullString Then
@@ -114,7 +114,7 @@ Partial Public Class frm444ELECT
                         End If
                     End If
 
-                    If output(2) <> "" Then
+                    If IsNumeric(output(2)) Then
                         If arrUnitNamemetnus(2) = vbNullString Then
                             uval_converted(2) = output(2)
                         ElseIf arrUnitNameorig(2) = vbNullString Then
@@ -132,7 +132,7 @@ Partial Public Class frm444ELECT
                         End If
                     End If
 
-                    If output(3) <> "" Then
+                    If IsNumeric(output(3)) Then
                         If arrUnitNamemetnus(3) = vbNullString Then
                             uval_converted(3) = output(3)
                         ElseIf arrUnitNameorig(3) = vbNullString Then
@@ -151,7 +151,7 @@ Partial Public Class frm444ELECT
                     End If
                     ' Branch order decides which entry is solved: the first entry whose other
                     ' three converted entries are all numeric. If fewer than three are numeric, as
-                    ' with two inputs, no branch runs and no text box changes.
+                    ' with two inputs, no branch runs and the message asks for three inputs.
                     If IsNumeric(uval_converted(0)) = True And IsNumeric(uval_converted(1)) = True And IsNumeric(uval_converted(2)) = True Then
                         ' The + inside CDbl matters. These entries hold text, and + between two
                         ' strings joins them, so "1000"+"2000" would give "10002000" instead of
@@ -273,6 +273,8 @@ Partial Public Class frm444ELECT
                         End If
                         txtValues1.Text = Ans_Format_function(output_converted(0))
 
+                    Else
+                        MsgBox("You need atleast three inputs", 64, "EngCalc- CYVELOR Tech")
                     End If
 
                 End If
