@@ -163,7 +163,7 @@ Public Class FuncClass
     ''' </summary>
     Public Function Permutation(ByVal n As Double, ByVal r As Double) As Double
         Try
-            If n < 1 Or r < 1 Or n < r Then
+            If n < 1 Or r < 0 Or n < r Then
                 _Error = True
                 Permutation = 0 : Exit Function
             ElseIf n = r Then

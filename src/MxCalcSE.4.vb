@@ -504,9 +504,9 @@ Partial Public Class MxCalcSE
     Public Function fact(ByVal NUM As Long) As Object
         Dim FACTORIAL As Integer
         Try
-            ' Zero and negative inputs write a message to txtVal and return NUM unchanged. Inputs
-            ' above 25 do the same with a different message.
-            If (NUM < 0 Or NUM = 0) Then
+            ' Negative inputs write a message to txtVal and return NUM unchanged. Inputs above 25
+            ' do the same with a different message.
+            If (NUM < 0) Then
                 txtVal.Text = "Illegal Negative Factorial"
                 fact = NUM
             Else
