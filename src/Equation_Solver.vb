@@ -767,6 +767,8 @@ Public Class Equation_Solver
             X_Horiz = X_Horiz + 58
         Next
 
+        If bmp_Button IsNot Nothing Then bmp_Button.Dispose()
+        If bmp_Pressed IsNot Nothing Then bmp_Pressed.Dispose()
         bool_Menu = True
         Panel_Menu.Visible = False
 

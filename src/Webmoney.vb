@@ -1111,6 +1111,8 @@ Public Class Webmoney
             Menubtn(i).PressedImage = Copy(img_press, int_x, int_y)
             int_x = int_x + 58
         Next
+        If img IsNot Nothing Then img.Dispose()
+        If img_press IsNot Nothing Then img_press.Dispose()
         bool_Menu = True
         Panel_Menu.Visible = False
     End Sub
