@@ -144,6 +144,20 @@ Public Class CustomizeTests
                            Sql("update tbMain set DF='0'")
                        End Try
                    End Sub)
+        RunProgram(Sub()
+                       Dim f As frmoption = Customize()
+                       Tap(f.rbutFormula)
+                       Pick(f.cbProperty1, "Electrical")
+                       Pick(f.lst1, "Voltage Divider")
+                       Tap(f.rightarr)
+                   End Sub)
+        RunProgram(Sub()
+                       Try
+                           Assert.DoesNotContain("Voltage Divider", Shown(Screen(Of frmMain)().lstMain).Split("|"c))
+                       Finally
+                           Sql("update tbMain set DF='0'")
+                       End Try
+                   End Sub)
     End Sub
 
     <Fact>
@@ -193,6 +207,13 @@ Public Class CustomizeTests
                            Pick(f.lst2, "km")
                            Tap(f.leftarr)
                            Assert.Equal(length, f.lst1.Items.Count)
+                           Pick(f.lst1, "km")
+                           Tap(f.rightarr)
+                           Pick(f.lst1, "m")
+                           Tap(f.rightarr)
+                           Pick(f.lst2, "km")
+                           Tap(f.leftarr)
+                           Assert.Equal("m", Shown(f.lst2))
                            Pick(f.cbProperty1, "Time")
                            Dim time As Integer = f.lst1.Items.Count
                            Tap(f.rightdblarr)
@@ -216,16 +237,30 @@ Public Class CustomizeTests
                        Try
                            Tap(Screen(Of frmMain)().MenuItem12)
                            Dim n As frmNew = Screen(Of frmNew)()
-                           n.txtValue.Text = "Luminance"
-                           n.txtUnitValue.Text = "nit"
+                           n.txtValue.Text = "Span"
+                           n.txtUnitValue.Text = "km"
                            Tap(n.MenuItem1)
                            Assert.Empty(Messages.Skip(1))
-                           Assert.Equal("nit", Shown(MxUnits("Luminance").lst_From_To))
+                           Assert.Equal("km", Shown(MxUnits("Span").lst_From_To))
+                           Screen(Of MxCalcSE)().Close()
+                           Dim f As frmoption = Customize()
+                           Tap(f.rbutUnit)
+                           Pick(f.cbProperty1, "Span")
+                           Pick(f.lst1, "km")
+                           Tap(f.rightarr)
+                           Assert.Equal("km", Shown(f.lst2))
+                           Pick(f.cbProperty1, "Length")
+                           Assert.Contains("km", Shown(f.lst1).Split("|"c))
+                           Pick(f.cbProperty1, "Span")
+                           Pick(f.lst2, "km")
+                           Tap(f.leftarr)
+                           Assert.Equal("km", Shown(f.lst1))
                        Finally
-                           Sql("delete from tbUnits where PropID in (select PropID from tbProperty where TypeName=@p0)", "Luminance")
-                           Sql("delete from tbUserUnits where PropID in (select PropID from tbProperty where TypeName=@p0)", "Luminance")
-                           Sql("delete from tbProperty where TypeName=@p0", "Luminance")
-                           Sql("delete from tbUserProperty where TypeName=@p0", "Luminance")
+                           Sql("update tbUnits set DF='0'")
+                           Sql("delete from tbUnits where PropID in (select PropID from tbProperty where TypeName=@p0)", "Span")
+                           Sql("delete from tbUserUnits where PropID in (select PropID from tbProperty where TypeName=@p0)", "Span")
+                           Sql("delete from tbProperty where TypeName=@p0", "Span")
+                           Sql("delete from tbUserProperty where TypeName=@p0", "Span")
                        End Try
                    End Sub)
     End Sub

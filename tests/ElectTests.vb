@@ -254,6 +254,11 @@ Public Class ElectTests
                        f.Close()
 
                        f = Open(Of CommonfrmAUTO)("Automotive", "Model Car Life Size Scale")
+                       f.txtValues0.Text = "1"
+                       f.txtValues1.Text = "4"
+                       Tap(f.MenuItem1)
+                       Assert.Equal("Please select a value first", Messages.Last)
+                       Assert.Equal({"", ""}, {f.txtValOP0.Text, f.txtValOP1.Text})
                        Pick(f.cboval0, "Eighth")
                        f.txtValues0.Text = "1"
                        f.txtValues1.Text = "4"
@@ -380,6 +385,10 @@ Public Class ElectTests
                        Dim name As String = "auto-" & Guid.NewGuid().ToString("N")
                        Tap(f.MenuItem2)
                        Assert.Equal("Highway Crosswind", f.TextBox3.Text)
+                       f.TextBox3.Text = "auto/" & name
+                       Tap(f.Buttonsave)
+                       Assert.Contains("auto/" & name, Messages.Last)
+                       Assert.True(f.Panelsave.Visible)
                        f.TextBox3.Text = name
                        Tap(f.Buttonsave)
                        Dim report As String = File.ReadAllText("/My Documents/" & name & ".txt")
@@ -389,6 +398,18 @@ Public Class ElectTests
                        Assert.Contains("Highway Forward Speed (km/h) = gain" & vbCrLf & " = " & f.txtValOP3.Text, report)
                        Tap(f.MenuItem3)
                        Assert.Equal({"", ""}, {f.txtValues2.Text, f.txtValOP3.Text})
+                       f.txtValues0.Text = "30"
+                       f.txtValues1.Text = "60"
+                       f.txtValues2.Text = "100"
+                       Tap(f.MenuItem1)
+                       Assert.Equal("loss", f.txtValOP2.Text)
+                       f.txtValues1.Text = "120"
+                       Tap(f.MenuItem1)
+                       Assert.Equal("gain", f.txtValOP2.Text)
+                       f.txtValues0.Text = "0"
+                       f.txtValues1.Text = "360"
+                       Tap(f.MenuItem1)
+                       Assert.Equal("0", f.txtValOP1.Text)
                    End Sub)
     End Sub
 

@@ -137,6 +137,7 @@ Public Class UnitsTests
                        Launch("Automotive", "Ring and Pinion")
                        Dim g = Screen(Of frm444AUTO)()
                        Assert.Equal("4.1", Calc(g, "41", "10", "")(2))
+                       Assert.Equal("4.1", Calc(g, "41", "10", "4..1")(2))
                        Assert.Equal(10, CDbl(Calc(g, "41", "", "4.1")(1)), 9)
                    End Sub)
     End Sub
@@ -147,6 +148,8 @@ Public Class UnitsTests
                        Launch("Electrical", "Voltage Divider")
                        Assert.Equal({"12", "1", "2", "3"}, Calc(Screen(Of frm444ELECT)(), "12", "1", "2", "3"))
                        Assert.Equal("You need only three inputs, please press clear and enter only three inputs", Messages.Last)
+                       Calc(Screen(Of frm444ELECT)(), "12", "1000", "", "")
+                       Assert.Equal("You need atleast three inputs", Messages.Last)
                        Calc(Screen(Of frm444ELECT)(), "12", "", "", "")
                        Assert.Equal("You need atleast three inputs", Messages.Last)
                        Launch("Electrical", "Transformer Values (Single Phase)")
@@ -155,6 +158,9 @@ Public Class UnitsTests
                        Launch("Electrical", "Ohm's Law Factors With Power")
                        Assert.Equal({"12", "3", "4", ""}, Calc(Screen(Of frm444AUTO)(), "12", "3", "4", ""))
                        Assert.Equal("You cannot have more than two inputs", Messages.Last)
+                       Launch("Automotive", "Speedometer")
+                       Calc(Screen(Of frm444AUTO)(), "625", "650", "", "")
+                       Assert.Equal("You need atleast three inputs", Messages.Last)
                    End Sub)
     End Sub
 
@@ -216,6 +222,11 @@ Public Class UnitsTests
                        Launch("Electrical", "Voltage Divider")
                        Dim f = Screen(Of frm444ELECT)()
                        Calc(f, "12", "1000", "", "8")
+                       Tap(f.MenuItem3)
+                       f.TextBox3.Text = "units/vd"
+                       Tap(f.Buttonsave)
+                       Assert.Equal("File could not be saved. Please enter a valid file name.", Messages.Last)
+                       Assert.True(f.Panelsave.Visible)
                        For n As Integer = 1 To 2
                            Tap(f.MenuItem3)
                            Assert.Equal("Voltage Divider", f.TextBox3.Text)
@@ -261,6 +272,10 @@ Public Class UnitsTests
                        Calc(f, "41", "10", "")
                        Tap(f.MenuItem3)
                        Assert.Equal("Ring and Pinion", f.TextBox3.Text)
+                       f.TextBox3.Text = "units/rp"
+                       Tap(f.Buttonsave)
+                       Assert.Equal("Invalid File Name", Messages.Last)
+                       Assert.True(f.Panelsave.Visible)
                        f.TextBox3.Text = "unitsrp"
                        Tap(f.Buttonsave)
                        Dim report As String = IO.File.ReadAllText(file)
