@@ -1,4 +1,0 @@
-Partial Public Class CommonFormELECT
-    Inherits System.Windows.Forms.Form
-
-End Class
