@@ -1,9 +1,0 @@
-Imports System.Math
-Partial Public Class CommonfrmAUTO
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-
-End Class
