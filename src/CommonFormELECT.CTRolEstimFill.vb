@@ -266,7 +266,7 @@ Partial Public Class CommonFormELECT
         ' kcmil" and "250000". Adding, removing or reordering an entry in either list breaks that
         ' pairing unless the other list changes the same way.
         ComboBox2.Items.Add("1620")
-        ComboBox2.Items.Add("2560")
+        ComboBox2.Items.Add("2580")
         ComboBox2.Items.Add("4110")
         ComboBox2.Items.Add("6530")
         ComboBox2.Items.Add("10380")

@@ -51,7 +51,7 @@ Partial Public Class CommonFormELECT
                     If Vwire = 0 Then
                         t = 1620
                     ElseIf Vwire = 1 Then
-                        t = 2560
+                        t = 2580
                     ElseIf Vwire = 2 Then
                         t = 4110
                     ElseIf Vwire = 3 Then

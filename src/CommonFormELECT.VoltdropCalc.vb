@@ -48,7 +48,7 @@ Partial Public Class CommonFormELECT
             If CDbl(cbo) = 0 Then
                 strmslk = 1620
             ElseIf CDbl(cbo) = 1 Then
-                strmslk = 2560
+                strmslk = 2580
             ElseIf CDbl(cbo) = 2 Then
                 strmslk = 4110
             ElseIf CDbl(cbo) = 3 Then

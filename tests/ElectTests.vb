@@ -50,6 +50,10 @@ Public Class ElectTests
                        Near(104.196339619397, f.txtValOP1)
                        Assert.Equal("10380", f.txtValOP2.Text)
                        Near(13.1697169838356, f.txtValOP3)
+                       ' 16 AWG is 2580 cmil
+                       Pick(f.cboval1, "16 AWG")
+                       Tap(f.MenuItem1)
+                       Assert.Equal("2580", f.txtValOP2.Text)
                    End Sub)
     End Sub
 
@@ -109,6 +113,9 @@ Public Class ElectTests
                        Near(1611.97302483724, f.txtValOP3)
                        Near(20.5342231977109, f.txtValOP4)
                        Near(251.426391954783, f.txtValOP5)
+                       Pick(f.cboval1, "16 AWG")
+                       Tap(f.MenuItem1)
+                       Near(0.18465108121152 * 2580 / 10380, f.txtValOP1)
                        f.Close()
 
                        f = Open(Of CommonFormELECT)("Electrical", "Cable Tension Pull Calculator for Sheave and Sidewall Pressure")
@@ -139,6 +146,9 @@ Public Class ElectTests
                        Tap(f.MenuItem1)
                        ' Sqrt(8 x 32.808 ft x 500 lbf / 0.18465 lb per ft), in m
                        Near(256.957648652776, f.txtValOP0)
+                       Pick(f.cboval1, "16 AWG")
+                       Tap(f.MenuItem1)
+                       Near(256.957648652776 * Math.Sqrt(10380 / 2580), f.txtValOP0)
                    End Sub)
     End Sub
 
