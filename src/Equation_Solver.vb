@@ -237,8 +237,8 @@ Public Class Equation_Solver
         b2 = txt_Y2.Text
         e = txt_E1.Text
         f = txt_E2.Text
-        ' Only identical coefficient rows are rejected at this point.
-        If (a1 = a2) And (b1 = b2) Then
+        ' Identical or parallel coefficient rows (a zero determinant) are rejected at this point.
+        If (a1 * b2 = a2 * b1) Then
             MsgBox("Is not a linear Equation")
         Else
             ' Multiplying the first equation by a2 and the second by a1, then subtracting, gives
@@ -248,8 +248,9 @@ Public Class Equation_Solver
             Dety = b2 * a1
             D = (e * a2) - (f * a1)
             y = (D) / (Detx - Dety)
-            ' x is recovered from the first equation, so a1 is the divisor here.
+            ' x is recovered from the first equation, or from the second where a1 is zero.
             x = (e - (y * b1)) / a1
+            If a1 = 0 Then x = (f - (y * b2)) / a2
             txt_RX.Text = x
             txt_RY.Text = y
         End If
@@ -292,8 +293,10 @@ Public Class Equation_Solver
         For i = 1 To 2
             For j = i + 1 To 3
                 ' A zero pivot can only be fixed by swapping with a row whose entry in that column
-                ' is non-zero. If both are zero, the solve is abandoned.
+                ' is non-zero. If both are zero, the next row is tried; after the last row, the
+                ' solve is abandoned.
                 If (A(j, i) = 0 And A(i, i) = 0) Then
+                    If j < 3 Then Continue For
                     MsgBox("Invalid or Inconplete set of equations")
                     Exit Sub
                 End If

@@ -132,7 +132,18 @@ Public Class CurrencyTests
                        Solve(s, {s.txt_X1, s.txt_Y1, s.txt_Z1}, {"", "", ""})
                        Assert.Equal({"1", "1", "1"}, {s.txt_X1.Text, s.txt_Y1.Text, s.txt_Z1.Text})
                        Assert.Equal("There is no real roots to equation", Messages.Last())
+                       s = Solver(1)
+                       ' 2y = 4, x + y = 3: x comes from the second equation.
+                       Solve(s, {s.txt_X1, s.txt_Y1, s.txt_E1, s.txt_X2, s.txt_Y2, s.txt_E2}, {"0", "2", "4", "1", "1", "3"})
+                       Assert.Equal({"1", "2"}, {s.txt_RX.Text, s.txt_RY.Text})
+                       ' x + 2y = 3, 2x + 4y = 5: parallel lines.
+                       Solve(s, {s.txt_X1, s.txt_Y1, s.txt_E1, s.txt_X2, s.txt_Y2, s.txt_E2}, {"1", "2", "3", "2", "4", "5"})
+                       Assert.Equal("Is not a linear Equation", Messages.Last())
                        s = Solver(2)
+                       ' y + z = 5, y - z = -1, x + y + z = 6: only row 3 has an x, so rows 1 and 3 swap.
+                       Solve(s, {s.txt_X1, s.txt_Y1, s.txt_Z1, s.txt_E1, s.txt_X2, s.txt_Y2, s.txt_Z2, s.txt_E2, s.txt_X3, s.txt_Y3, s.txt_Z3, s.txt_E3},
+                             {"0", "1", "1", "5", "0", "1", "-1", "-1", "1", "1", "1", "6"})
+                       Assert.Equal({"1", "2", "3"}, {s.txt_RX.Text, s.txt_RY.Text, s.txt_RZ.Text})
                        ' y + z = 5, x + z = 4, x + y = 3: the zero first pivot swaps rows 1 and 2.
                        Solve(s, {s.txt_X1, s.txt_Y1, s.txt_Z1, s.txt_E1, s.txt_X2, s.txt_Y2, s.txt_Z2, s.txt_E2, s.txt_X3, s.txt_Y3, s.txt_Z3, s.txt_E3},
                              {"0", "1", "1", "5", "1", "0", "1", "4", "1", "1", "0", "3"})
