@@ -502,7 +502,7 @@ Partial Public Class MxCalcSE
         Catch : End Try
     End Sub
     Public Function fact(ByVal NUM As Long) As Object
-        Dim FACTORIAL As Integer
+        Dim FACTORIAL As Double
         Try
             ' Negative inputs write a message to txtVal and return NUM unchanged. Inputs above 25
             ' do the same with a different message.
