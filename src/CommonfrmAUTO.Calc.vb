@@ -554,7 +554,6 @@ Partial Public Class CommonfrmAUTO
     Private Sub CommonfrmAUTO_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' strnum is reset so that the next use of the form starts from the raw text box values.
         registry.strnum = Nothing
-        Me.Close()
     End Sub
 
 End Class

@@ -1162,6 +1162,5 @@ Public Class FrmConstperiodic
     End Sub
 
     Private Sub FrmConstperiodic_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
     End Sub
 End Class

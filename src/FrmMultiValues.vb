@@ -133,7 +133,6 @@ Public Class FrmMultiValues
         End Try
     End Sub
     Private Sub FrmMultiValues_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
     End Sub
     ''' <summary>
     ''' The primary screen's bounds, not the form's, decide the orientation here. A screen whose

@@ -196,7 +196,6 @@ Partial Public Class MxCalcSE
     Private Sub MxCalcSE_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' Saves before the form closes so the state is on disk for the next Load_Data.
         Save_Data()
-        Me.Close()
     End Sub
 
     Private Sub PnlStatistics_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PnlStatistics.GotFocus

@@ -69,7 +69,6 @@ Partial Public Class frm444AUTO
     Private Sub frm444_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' registry.strnum is cleared every time the form is closing.
         registry.strnum = Nothing
-        Me.Close()
     End Sub
 
     Private Sub VScrollBar1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VScrollBar1.ValueChanged

@@ -197,7 +197,6 @@ Partial Public Class frm444ELECT
 
     Private Sub frm444_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         strnum = Nothing
-        Me.Close()
     End Sub
 
 

@@ -125,7 +125,6 @@ Public Class frmAbout
 
     End Sub
     Private Sub frmAbout_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
 
     End Sub
    

@@ -142,7 +142,6 @@ Partial Public Class CommonFormELECT
 	Private Sub CommonFormELECT_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Clearing strnum means the next calculation starts from the raw typed values.
         strnum = vbNullString
-        Me.Close()
 	End Sub
 End Class
 

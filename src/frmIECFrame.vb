@@ -198,6 +198,5 @@ Public Class frmIECFrame
     End Sub
 
     Private Sub frmIECFrame_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
     End Sub
 End Class

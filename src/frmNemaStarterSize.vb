@@ -112,6 +112,5 @@ Public Class frmNemaStarterSize
     End Sub
 
     Private Sub frmNemaStarterSize_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Close()
     End Sub
 End Class

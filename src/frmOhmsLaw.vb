@@ -542,6 +542,5 @@ Public Class frmOhmsLaw
 
 
     Private Sub frmOhmsLaw_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
     End Sub
 End Class

@@ -771,7 +771,6 @@ Public Class frmoption
 
 
     Private Sub frmoption_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
     End Sub
     Private Sub rbutGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbutGroup.Click
         Me.cbProperty1.Visible = False

@@ -199,7 +199,6 @@ Partial Public Class frmSolarRadiation
     End Sub
 
     Private Sub frmSolarRadiation_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Me.Close()
     End Sub
 
 End Class
