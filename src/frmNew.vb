@@ -349,6 +349,11 @@ Public Class frmNew
             ' The base unit is found by re-encrypting the decrypted name shown in cbUnit. It is
             ' scoped to the property remembered in cbProp_newid.
             rec2.Open("select * from tbUnits where UName ='" & Replace(encUBU, "'", "''") & "'and PropID ='" & Replace(cbProp_newid, "'", "''") & "'", con, LockType.adLockOptimistic, System.Data.CommandType.Text)
+            ' A name typed into the box that no unit of the property has finds no row.
+            If rec2.EOF Then
+                MsgBox("Select a Property from the list Below", MsgBoxStyle.Critical, "EngCalc- CYVELOR Tech")
+                Exit Sub
+            End If
 
             Dim dblBaseUnit1 As String
             dblBaseUnit1 = CStr(rec2.Fields(2).Value)

@@ -314,7 +314,12 @@ Public Class CustomizeTests
                        n.txtValue.Text = "dm"
                        n.txtUnitValue.Text = "10"
                        Tap(n.MenuItem1)
-                       Assert.Equal({"Invalid Base Unit", "Invalid Base Unit", "Invalid Property Name", "Invalid Base Unit", "Invalid Unit Name", "Select a Property from the list Below"}, Messages.Skip(1).ToArray())
+                       ' A base unit typed over the picked one, that Length does not have.
+                       Pick(n.cbProperty, "Length")
+                       Pick(n.cbUnit, "cm")
+                       n.cbUnit.Text = "cmx"
+                       Tap(n.MenuItem1)
+                       Assert.Equal({"Invalid Base Unit", "Invalid Base Unit", "Invalid Property Name", "Invalid Base Unit", "Invalid Unit Name", "Select a Property from the list Below", "Select a Property from the list Below"}, Messages.Skip(1).ToArray())
                        Assert.Equal(before, Sql("select count(*) from tbProperty").ToString() & "," & Sql("select count(*) from tbUnits").ToString())
                    End Sub)
     End Sub
