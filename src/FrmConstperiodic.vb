@@ -167,8 +167,8 @@ Public Class FrmConstperiodic
         Catch
 
             'Close the recordset
-            rec1.Close()
-            rec2.Close()
+            If rec1.State <> 0 Then rec1.Close()
+            If rec2.State <> 0 Then rec2.Close()
         End Try
         ' The style applies only while ts1.MappingName equals the DataTable name "newTable" given
         ' when the table was created.
